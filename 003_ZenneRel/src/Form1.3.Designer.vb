@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InfosAdresse As System.Windows.Forms.Label
+    Friend WithEvents InfosIdentifiant As System.Windows.Forms.Label
+    Friend WithEvents InfoPanel As System.Windows.Forms.GroupBox
+    Friend WithEvents FiltreHeureFin As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LocalHeureFin As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LocalHeureDebut As System.Windows.Forms.ComboBox
+    Friend WithEvents LocalType As System.Windows.Forms.ComboBox
+    Friend WithEvents LocalCamNr As System.Windows.Forms.ComboBox
+    Friend WithEvents LocalCalendar As System.Windows.Forms.MonthCalendar
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents SlideApercu As System.Windows.Forms.PictureBox
+    Friend WithEvents Advanced As System.Windows.Forms.CheckBox
+    Friend WithEvents LocalSearch As System.Windows.Forms.TextBox
+    Friend WithEvents prev As AxCTDX9Lib.AxCTDx9
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents PictureZoom As System.Windows.Forms.TrackBar
+    Friend WithEvents PicDroite As System.Windows.Forms.Button
+    Friend WithEvents PicGauche As System.Windows.Forms.Button
+    Friend WithEvents PicCentre As System.Windows.Forms.Button
+    Friend WithEvents PicBas As System.Windows.Forms.Button
+    Friend WithEvents PicHaut As System.Windows.Forms.Button
+    Friend WithEvents PicBasTimer As System.Windows.Forms.Timer
+    Friend WithEvents PicGaucheTimer As System.Windows.Forms.Timer
+    Friend WithEvents PicDroiteTimer As System.Windows.Forms.Timer
+    Private WithEvents PicHautTimer As System.Windows.Forms.Timer
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ZenneRel_Btn As System.Windows.Forms.Button
+    Friend WithEvents Zennerel_check As System.Windows.Forms.CheckBox
+    Friend WithEvents Cherche_Dossier As System.Windows.Forms.Button
+    Friend WithEvents Zennerel_Dossier As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Help_Btn As System.Windows.Forms.Button
+    Friend WithEvents RecWatcher As System.IO.FileSystemWatcher
+    Friend WithEvents PhotoWatcher As System.IO.FileSystemWatcher
+    Friend WithEvents ZenneRel_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Eac_panel As System.Windows.Forms.Panel
+    Friend WithEvents Eac_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents EAC_Btn As System.Windows.Forms.Button
+    Friend WithEvents Welvifen_panel As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BatimentCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents SiteCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Welvifen_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents Welvifen_Btn As System.Windows.Forms.Button
+    Friend WithEvents MultLansato_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents MultLansatoCombo As System.Windows.Forms.ComboBox
+End Class
