@@ -262,4 +262,250 @@ namespace AxCTDX9Lib
             this.data = data;
         }
     }
+
+    public delegate void _DCTDx9Events_BypassSerialDataEventEventHandler(object sender, _DCTDx9Events_BypassSerialDataEventEvent e);
+
+    public class _DCTDx9Events_ConfigReceivedEvent
+    {
+        public string pBuff;
+
+        public _DCTDx9Events_ConfigReceivedEvent(string pBuff)
+        {
+            this.pBuff = pBuff;
+        }
+    }
+
+    public delegate void _DCTDx9Events_ConfigReceivedEventHandler(object sender, _DCTDx9Events_ConfigReceivedEvent e);
+
+    public class _DCTDx9Events_GrabberSampleCallbackEvent
+    {
+        public short wParam;
+        public short lParam;
+
+        public _DCTDx9Events_GrabberSampleCallbackEvent(short wParam, short lParam)
+        {
+            this.wParam = wParam;
+            this.lParam = lParam;
+        }
+    }
+
+    public delegate void _DCTDx9Events_GrabberSampleCallbackEventHandler(object sender, _DCTDx9Events_GrabberSampleCallbackEvent e);
+
+    public class _DCTDx9Events_SaveToImageEvent
+    {
+        public bool bRet;
+
+        public _DCTDx9Events_SaveToImageEvent(bool bRet)
+        {
+            this.bRet = bRet;
+        }
+    }
+
+    public delegate void _DCTDx9Events_SaveToImageEventHandler(object sender, _DCTDx9Events_SaveToImageEvent e);
+
+    public class _DCTDx9Events_H110AckInfoDataEvent
+    {
+        public short cmd;
+        public short data1;
+        public short flg;
+
+        public _DCTDx9Events_H110AckInfoDataEvent(short cmd, short data1, short flg)
+        {
+            this.cmd = cmd;
+            this.data1 = data1;
+            this.flg = flg;
+        }
+    }
+
+    public delegate void _DCTDx9Events_H110AckInfoDataEventHandler(object sender, _DCTDx9Events_H110AckInfoDataEvent e);
+
+    public class _DCTDx9Events_HAckInfoDataEvent
+    {
+        public short cmd;
+        public short flg;
+        public short num;
+
+        public _DCTDx9Events_HAckInfoDataEvent(short cmd, short flg, short num)
+        {
+            this.cmd = cmd;
+            this.flg = flg;
+            this.num = num;
+        }
+    }
+
+    public delegate void _DCTDx9Events_HAckInfoDataEventHandler(object sender, _DCTDx9Events_HAckInfoDataEvent e);
+
+    public class _DCTDx9Events_HAckInfoMsgEvent
+    {
+        public string msg;
+
+        public _DCTDx9Events_HAckInfoMsgEvent(string msg)
+        {
+            this.msg = msg;
+        }
+    }
+
+    public delegate void _DCTDx9Events_HAckInfoMsgEventHandler(object sender, _DCTDx9Events_HAckInfoMsgEvent e);
+
+    public class _DCTDx9Events_HReadyInfoEvent
+    {
+        public short m_auth;
+        public short tmp;
+
+        public _DCTDx9Events_HReadyInfoEvent(short m_auth, short tmp)
+        {
+            this.m_auth = m_auth;
+            this.tmp = tmp;
+        }
+    }
+
+    public delegate void _DCTDx9Events_HReadyInfoEventHandler(object sender, _DCTDx9Events_HReadyInfoEvent e);
+
+    public class _DCTDx9Events_MouseDownEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DCTDx9Events_MouseDownEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DCTDx9Events_MouseDownEventHandler(object sender, _DCTDx9Events_MouseDownEvent e);
+
+    public class _DCTDx9Events_MouseMoveEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DCTDx9Events_MouseMoveEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DCTDx9Events_MouseMoveEventHandler(object sender, _DCTDx9Events_MouseMoveEvent e);
+
+    public class _DCTDx9Events_MouseUpEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DCTDx9Events_MouseUpEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DCTDx9Events_MouseUpEventHandler(object sender, _DCTDx9Events_MouseUpEvent e);
+
+    public class _DCTDx9Events_OnMPEG4FrameEvent
+    {
+        public short pFrame;
+        public int nFrameSize;
+        public short nFrameType;
+
+        public _DCTDx9Events_OnMPEG4FrameEvent(short pFrame, int nFrameSize, short nFrameType)
+        {
+            this.pFrame = pFrame;
+            this.nFrameSize = nFrameSize;
+            this.nFrameType = nFrameType;
+        }
+    }
+
+    public delegate void _DCTDx9Events_OnMPEG4FrameEventHandler(object sender, _DCTDx9Events_OnMPEG4FrameEvent e);
+
+    public class _DCTDx9Events_OnUrlDownStateEvent
+    {
+        public string filePath;
+        public int frnum;
+        public int tmp;
+
+        public _DCTDx9Events_OnUrlDownStateEvent(string filePath, int frnum, int tmp)
+        {
+            this.filePath = filePath;
+            this.frnum = frnum;
+            this.tmp = tmp;
+        }
+    }
+
+    public delegate void _DCTDx9Events_OnUrlDownStateEventHandler(object sender, _DCTDx9Events_OnUrlDownStateEvent e);
+
+    public class _DCTDx9Events_MouseWheelSHNEvent
+    {
+        public short nButton;
+        public short nShiftState;
+        public short zDelta;
+        public int x;
+        public int y;
+
+        public _DCTDx9Events_MouseWheelSHNEvent(short nButton, short nShiftState, short zDelta, int x, int y)
+        {
+            this.nButton = nButton;
+            this.nShiftState = nShiftState;
+            this.zDelta = zDelta;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DCTDx9Events_MouseWheelSHNEventHandler(object sender, _DCTDx9Events_MouseWheelSHNEvent e);
+
+    public class _DCTDx9Events_NfyRecvDataEvent
+    {
+        public short nCmd;
+        public string pBuf;
+        public int szBuf;
+
+        public _DCTDx9Events_NfyRecvDataEvent(short nCmd, string pBuf, int szBuf)
+        {
+            this.nCmd = nCmd;
+            this.pBuf = pBuf;
+            this.szBuf = szBuf;
+        }
+    }
+
+    public delegate void _DCTDx9Events_NfyRecvDataEventHandler(object sender, _DCTDx9Events_NfyRecvDataEvent e);
+
+    public class _DCTDx9Events_StreamBitrateEvent
+    {
+        public int fps;
+        public int kbps;
+
+        public _DCTDx9Events_StreamBitrateEvent(int fps, int kbps)
+        {
+            this.fps = fps;
+            this.kbps = kbps;
+        }
+    }
+
+    public delegate void _DCTDx9Events_StreamBitrateEventHandler(object sender, _DCTDx9Events_StreamBitrateEvent e);
+
+    public class _DCTDx9Events_NfySetMotionZoneInfoEvent
+    {
+        public bool bResult;
+
+        public _DCTDx9Events_NfySetMotionZoneInfoEvent(bool bResult)
+        {
+            this.bResult = bResult;
+        }
+    }
+
+    public delegate void _DCTDx9Events_NfySetMotionZoneInfoEventHandler(object sender, _DCTDx9Events_NfySetMotionZoneInfoEvent e);
 }

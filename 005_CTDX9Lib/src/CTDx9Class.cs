@@ -12,6 +12,14 @@ namespace CTDX9Lib {
   /// </summary>
   [ComImport, TypeLibType((short) (TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)), ClassInterface(ClassInterfaceType.None), Guid("5CB26FF7-663A-471F-BDA2-15FE6CCA1B6F"), ComSourceInterfaces("CTDX9Lib._DCTDx9Events\0\0")]
   public class CTDx9Class : _DCTDx9, CTDx9, _DCTDx9Events_Event {
+    [DispId(1)]
+    public virtual extern int StatusBarHeight { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+    [DispId(2)]
+    public virtual extern int ViewOption { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+    [DispId(3)]
+    public virtual extern int ZoomMode { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+    [DispId(4)]
+    public virtual extern int BorderThick { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
     /// <summary>
     /// Every member is an `extern` `InternalCall` stub, so the runtime routes each call to the COM
     /// object. Each `DispId` must equal the id in the type library, or the call reaches a different

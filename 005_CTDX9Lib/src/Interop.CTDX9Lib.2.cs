@@ -319,5 +319,17 @@ namespace CTDX9Lib {
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DCTDx9Events_UserExcessEventHandler();
+    
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.GuidAttribute("31E4AC5B-6DC7-4B63-AD97-0FF0430ECC2C")]
+    [System.Runtime.InteropServices.CoClassAttribute(typeof(CTDx9Class))]
+    public interface CTDx9 : _DCTDx9, _DCTDx9Events_Event {
+    }
+    
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DCTDx9Events), typeof(_DCTDx9Events_EventProvider))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface _DCTDx9Events_Event {
+    }
 }
 #pragma warning restore 1591
