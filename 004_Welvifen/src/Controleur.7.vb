@@ -345,7 +345,7 @@ Partial Public Class Controleur
         End Try
 
         'Replace Logo
-        Video.cameraillogo.Visible = True
+        Video.eltaviklogo.Visible = True
         Video.ConnectedState.Visible = True
 
         'Reactive Le Combo identifiant

@@ -1,11 +1,6 @@
 Partial Public Class Controleur
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The high bit of the returned Short is set while the key is down, so a negative value means
-    ''' "pressed". Checks of "&gt; -1" mean "not pressed".
-    ''' </summary>
-    Public Declare Function GetKeyState Lib "user32" (ByVal nVirtKey As Integer) As Short
 
     Private Sub SiteChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Site_Combo.SelectedValueChanged
         Stabu_Combo.Items.Clear()
@@ -54,7 +49,7 @@ Partial Public Class Controleur
         End If
         DECOWANTED = True
         Video.AxCTDx91.DisConnectSvr()
-        Video.cameraillogo.Visible = True
+        Video.eltaviklogo.Visible = True
         Video.ConnectedState.Visible = True
         Identifiant_Combo.Enabled = True
         Site_Combo.Enabled = True

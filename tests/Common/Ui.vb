@@ -42,4 +42,10 @@ Public Module Ui
         End Try
         Return texts.ToString()
     End Function
+
+    ''' <summary>Raises a control's event as a user would, through its protected On* method.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        Dim m As MethodInfo = GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic)
+        m.Invoke(c, New Object() {If(e, EventArgs.Empty)})
+    End Sub
 End Module
