@@ -14,7 +14,7 @@ Partial Public Class Form1
 
 #Region "Lecture"
 
-    Private Sub PlayerPlayPause_Click()
+    Private Sub PlayerPlayPause_Click() Handles PlayerPlayPause.Click
 
         ' Once stopped, the player has no open file, so play restarts from the list selection
         ' instead of resuming.
@@ -28,7 +28,7 @@ Partial Public Class Form1
                 justnextbtn.Visible = False
                 justprevbtn.Visible = False
                 PlayerPlayPause.Image = My.Resources.Pause1
-
+                PlayerState.Text = "Lecture"
                 PlayerPlayPause.Text = ""
             Else
                 If PlayerPlayPause.Text = "" Then
@@ -46,7 +46,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub Playerpause_mousedown()
+    Private Sub Playerpause_mousedown() Handles PlayerPlayPause.MouseDown
 
         If PlayerPlayPause.Text = "." Then
             PlayerPlayPause.Image = My.Resources.play_i
@@ -55,7 +55,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub Playerpause_mouseup()
+    Private Sub Playerpause_mouseup() Handles PlayerPlayPause.MouseUp
 
         If PlayerPlayPause.Text = "." Then
             PlayerPlayPause.Image = My.Resources.Play1
@@ -67,7 +67,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Stop"
-    Public Sub PlayerStopSub()
+    Public Sub PlayerStopSub() Handles PlayerStop.Click
         Try
             ctd.StopFile()
         Catch ex As Exception
@@ -83,16 +83,16 @@ Partial Public Class Form1
         PlayerPlayPause.Image = Nothing
         PlayerPlayPause.Text = "."
     End Sub
-    Private Sub PlayerStop_mousedown()
+    Private Sub PlayerStop_mousedown() Handles PlayerStop.MouseDown
         PlayerStop.BackgroundImage = My.Resources.stop_i
     End Sub
-    Private Sub PlayerStop_mouseup()
+    Private Sub PlayerStop_mouseup() Handles PlayerStop.MouseUp
         PlayerStop.BackgroundImage = My.Resources._stop
     End Sub
 #End Region
 
 #Region "Suivant"
-    Private Sub PlayerNext_Click()
+    Private Sub PlayerNext_Click() Handles PlayerNext.Click
         Factor = 1
         RewindTimer.Enabled = False
         If LocalFileList.SelectedItems.Count > 0 Then
@@ -102,11 +102,11 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PlayerNext_MouseDown()
+    Private Sub PlayerNext_MouseDown() Handles PlayerNext.MouseDown
         PlayerNext.BackgroundImage = My.Resources.next_i
     End Sub
 
-    Private Sub PlayerNext_MouseUp()
+    Private Sub PlayerNext_MouseUp() Handles PlayerNext.MouseUp
         PlayerNext.BackgroundImage = My.Resources._next
     End Sub
 #End Region
@@ -133,7 +133,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Just Buttons"
-    Private Sub justprevbtn_Click()
+    Private Sub justprevbtn_Click() Handles justprevbtn.Click
         Dim myNewPos As Integer
         RewindTimer.Enabled = False
         Factor = 1
@@ -148,15 +148,15 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub justprevbtn_mousedown()
+    Private Sub justprevbtn_mousedown() Handles justprevbtn.MouseDown
         justprevbtn.BackgroundImage = My.Resources.playbacksmall_i
 
     End Sub
-    Private Sub justprevbtn_mouseup()
+    Private Sub justprevbtn_mouseup() Handles justprevbtn.MouseUp
         justprevbtn.BackgroundImage = My.Resources.playbacksmall
 
     End Sub
-    Private Sub justnextbtn_Click()
+    Private Sub justnextbtn_Click() Handles justnextbtn.Click
         RewindTimer.Enabled = False
         Factor = 1
         ctd.PlayFile(1)
@@ -166,11 +166,11 @@ Partial Public Class Form1
         ctd.PauseFile()
 
     End Sub
-    Private Sub justnextbtn_mousedown()
+    Private Sub justnextbtn_mousedown() Handles justnextbtn.MouseDown
         justnextbtn.BackgroundImage = My.Resources.playsmall_i
 
     End Sub
-    Private Sub justnextbtn_mouseup()
+    Private Sub justnextbtn_mouseup() Handles justnextbtn.MouseUp
         justnextbtn.BackgroundImage = My.Resources.playsmall
 
     End Sub
@@ -202,7 +202,7 @@ Partial Public Class Form1
         If MsgBox("Voulez vous supprimer " & LocalFileList.SelectedItems.Count & " élément(s) sélectionné(s)?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             For Each Fichier As String In LocalFileList.SelectedItems
                 ' The file shown in FileInfo is skipped rather than deleted.
-                If FileInfo.Text & ".eac" <> Fichier Then
+                If FileInfo.Text <> Fichier Then
                     Try
                         My.Computer.Clipboard.SetText(RecWatcher.Path & "\" & Fichier & ".eac")
                         File.Delete(RecWatcher.Path & "\" & Fichier & ".eac")
@@ -248,7 +248,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub LocalFileList_Clicked()
+    Private Sub LocalFileList_Clicked() Handles LocalFileList.Click
         Dim Selection As String
         ' The preview loads only when the preview panel is at its open height of 205. It shows the
         ' last selected item, paused at the start.
@@ -273,7 +273,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub LocalPlay_Click()
+    Private Sub LocalPlay_Click() Handles LocalPlay.Click, LocalPlayTwo.Click
         If LocalFileList.SelectedItems.Count > 0 Then
             PlayerStopSub()
             LireLocalFromList()
@@ -314,12 +314,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PlayerMute_MouseDown()
+    Private Sub PlayerMute_MouseDown() Handles PlayerMute.MouseDown
 
         PlayerMute.BackgroundImage = My.Resources.mute_i
 
     End Sub
-    Private Sub PlayerMute_MouseUp()
+    Private Sub PlayerMute_MouseUp() Handles PlayerMute.MouseUp
 
         PlayerMute.BackgroundImage = My.Resources.mute
 
@@ -388,7 +388,7 @@ Partial Public Class Form1
 
 #Region "AvancerRewind"
 
-    Private Sub PlayerFwd_Click()
+    Private Sub PlayerFwd_Click() Handles PlayerFwd.Click
         RewindTimer.Enabled = False
         ' Factor is shared with rewind. Clicks from normal speed go 2, 3, 4, 5, 6, 7, then back to
         ' 1 as plain playback.
@@ -410,13 +410,13 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub PlayerFwd_Mousedown()
+    Private Sub PlayerFwd_Mousedown() Handles PlayerFwd.MouseDown
 
 
         PlayerFwd.BackgroundImage = My.Resources.ffw_i
 
     End Sub
-    Private Sub PlayerFwd_Mouseup()
+    Private Sub PlayerFwd_Mouseup() Handles PlayerFwd.MouseUp
 
 
         PlayerFwd.BackgroundImage = My.Resources.ffw
@@ -428,7 +428,7 @@ Partial Public Class Form1
         ctd.SeekFrame(ctd.GetPlayPos() - Factor)
 
     End Sub
-    Private Sub PlayerRew_Click()
+    Private Sub PlayerRew_Click() Handles PlayerRew.Click
 
         ctd.PauseFile()
 
@@ -457,11 +457,11 @@ Partial Public Class Form1
         RewindTimer.Enabled = True
 
     End Sub
-    Private Sub PlayerRew_MouseDown()
+    Private Sub PlayerRew_MouseDown() Handles PlayerRew.MouseDown
         PlayerRew.BackgroundImage = My.Resources.rew_i
 
     End Sub
-    Private Sub PlayerRew_MouseUp()
+    Private Sub PlayerRew_MouseUp() Handles PlayerRew.MouseUp
         PlayerRew.BackgroundImage = My.Resources.rew
 
     End Sub
@@ -509,12 +509,12 @@ Partial Public Class Form1
         My.Computer.Audio.Play(My.Resources.photo, AudioPlayMode.Background)
 
     End Sub
-    Private Sub PlayerPhoto_MouseDown()
+    Private Sub PlayerPhoto_MouseDown() Handles PlayerPhoto.MouseDown
 
         PlayerPhoto.BackgroundImage = My.Resources.cam_i
 
     End Sub
-    Private Sub PlayerPhoto_MouseUp()
+    Private Sub PlayerPhoto_MouseUp() Handles PlayerPhoto.MouseUp
 
         PlayerPhoto.BackgroundImage = My.Resources.cam
 
@@ -527,12 +527,12 @@ Partial Public Class Form1
         ctd.SeekFrame(8)
 
     End Sub
-    Private Sub EventGet_Mousedown()
+    Private Sub EventGet_Mousedown() Handles EventGet.MouseDown
 
         EventGet.BackgroundImage = My.Resources.gotodetec_i
 
     End Sub
-    Private Sub EventGet_Mouseup()
+    Private Sub EventGet_Mouseup() Handles EventGet.MouseUp
 
         EventGet.BackgroundImage = My.Resources.gotodetec
 
@@ -546,7 +546,7 @@ Partial Public Class Form1
         'Chargement des screenshots....
         PicturesCol.Controls.Clear()
         Dim MetH As System.Windows.Forms.Button
-        Dim PicArray() As String = Directory.GetFiles(PhotoWatcher.Path & "\")
+        Dim PicArray() As String = Directory.GetFiles(PhotoWatcher.Path)
         For Each Item As String In PicArray
             ' Each file needs a dot in its name, or Substring(-1) throws.
             If Item.Substring(Item.LastIndexOf(".")) = ".bmp" Or Item.Substring(Item.LastIndexOf(".")) = ".jpg" Then
@@ -558,7 +558,7 @@ Partial Public Class Form1
                 ' Name holds the full path, which Picload uses to reopen the image and to set
                 ' pictodel.
                 MetH.Name = Item
-                MetH.Text = Item.Substring(Item.LastIndexOf("\") + 1)
+                MetH.Text = Path.GetFileName(Item)
                 MetH.TextAlign = ContentAlignment.BottomLeft
                 MetH.ForeColor = Color.White
                 MetH.Size = New System.Drawing.Size(100, 82)
@@ -593,13 +593,13 @@ Partial Public Class Form1
 
         'La PictureBox prend l'apparence du bouton....
         PictureView.BackgroundImage = New Bitmap(Toto)
-        FileInfo.Text = Toto.Substring(Toto.LastIndexOf("\") + 1)
+        FileInfo.Text = Path.GetFileName(Toto)
 
     End Sub
-    Public Sub OngletRight_Changed()
-        ' Index 2 is the photo tab. Leaving it hides the viewer and clears FileInfo, which the
+    Public Sub OngletRight_Changed() Handles OngletRight.SelectedIndexChanged
+        ' Index 1 is the photo tab. Leaving it hides the viewer and clears FileInfo, which the
         ' delete guard and photo names also read.
-        If OngletRight.SelectedIndex = 2 Then
+        If OngletRight.SelectedIndex = 1 Then
         Else
             PictureView.Visible = False
             PictureZoom.Visible = False
@@ -617,17 +617,17 @@ Partial Public Class Form1
 
 #Region "Infotechs"
 
-    Private Sub RecWatcher_Changed()
+    Private Sub RecWatcher_Changed() Handles RecWatcher.Changed
         LoadEnregistrements()
 
     End Sub
 
-    Private Sub PhotoWatcher_Changed()
+    Private Sub PhotoWatcher_Changed() Handles PhotoWatcher.Changed
         LoadPics()
 
     End Sub
 
-    Private Sub Calendrier_DateChanged()
+    Private Sub Calendrier_DateChanged() Handles Calendrier.DateChanged
 
         ' Listing runs only with a device address set and while the download button reads
         ' "TELECHARGER".
@@ -671,7 +671,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub GlobalProgressOnListing(ByVal sender As Object, ByVal e As WebBrowserProgressChangedEventArgs)
+    Public Sub GlobalProgressOnListing(ByVal sender As Object, ByVal e As WebBrowserProgressChangedEventArgs) Handles ListDl.ProgressChanged
         Try
             ' The ratio must land in 0 to 100 before it reaches Progress.Value. A zero
             ' MaximumProgress gives NaN or Infinity, which fails both tests and skips the update.
@@ -700,7 +700,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Sub treatlist()
+    Sub treatlist() Handles ListDl.DocumentCompleted, FiltreCamera.SelectionChangeCommitted, FiltreType.SelectionChangeCommitted, FiltreHeureFin.SelectionChangeCommitted
         ' Both lists are cleared first, so each listing replaces the previous one.
         VraieListeFichiers.Items.Clear()
         DistantListAffiche.Items.Clear()
@@ -726,6 +726,7 @@ Partial Public Class Form1
                     ' Substring on Nothing throws.
                     Dim Filt As Integer = FiltreHeure.SelectedItem.Substring(0, 2)
                     Dim FiltFin As Integer = FiltreHeureFin.SelectedItem.Substring(0, 2)
+                    If FiltFin = 0 Then FiltFin = 24 ' "00h" is the end of the day.
                     ' The hour is the two characters starting ten from the end of the name. The
                     ' start hour matches exactly, and later hours must be strictly below the end
                     ' hour: a filter of 08 to 12 keeps 08, 09, 10 and 11 but not 12.

@@ -185,7 +185,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "CheckBox1_CheckedChanged"
-    Private Sub CheckBox1_CheckedChanged()
+    Private Sub CheckBox1_CheckedChanged() Handles DistantTous.CheckedChanged
         If DistantTous.Checked = True Then
             For ii As Integer = 0 To DistantListAffiche.Items.Count - 1
                 DistantListAffiche.SetSelected(ii, True)
@@ -204,7 +204,7 @@ Partial Public Class Form1
     ''' Each call starts one download and advances DlNr. Once DlNr reaches the number of selected
     ''' items, it restores the controls instead.
     ''' </summary>
-    Private Sub BackgroundDL()
+    Private Sub BackgroundDL() Handles dlclient.DownloadFileCompleted
         ' Equivalent to DlNr < selected count, since DlNr is zero-based.
         If DlNr + 1 < DistantListAffiche.SelectedItems.Count Or DlNr + 1 = DistantListAffiche.SelectedItems.Count Then
             ' Indexes VraieListeFichiers by the same position as the displayed selection. This
@@ -259,7 +259,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "TelechArchive_click()"
-    Private Sub TelechArchive_Click()
+    Private Sub TelechArchive_Click() Handles TelechArchive.Click
         ' The button caption doubles as the download state. "TELECHARGER" must stay identical here
         ' and where it is set back.
         If TelechArchive.Text = "TELECHARGER" Then
@@ -302,7 +302,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "mise à jour de la heure de fin en fonction de la heure début"
-    Private Sub FiltreHeure_SelectedIndexChanged()
+    Private Sub FiltreHeure_SelectedIndexChanged() Handles FiltreHeure.SelectionChangeCommitted
         ' Clears the select-all box because the remote list is rebuilt by treatlist.
         DistantTous.Checked = False
         FiltreHeureFin.Items.Clear()
@@ -329,14 +329,14 @@ Partial Public Class Form1
 #End Region
 
 #Region "LocalHeureFin Selectedindexchanged"
-    Private Sub LocalHeureFin_SelectedIndexChanged()
+    Private Sub LocalHeureFin_SelectedIndexChanged() Handles LocalHeureFin.SelectionChangeCommitted
         LocalSelectCheckBox.Checked = False
         LoadEnregistrements()
     End Sub
 #End Region
 
 #Region "LocalHeureDebut Selectedindexchanged"
-    Private Sub LocalHeureDebut_SelectedIndexChanged()
+    Private Sub LocalHeureDebut_SelectedIndexChanged() Handles LocalHeureDebut.SelectionChangeCommitted
         LocalHeureFin.Items.Clear()
         If LocalHeureDebut.SelectedItem.ToString <> "" Then
             ' Same end-hour rule as the remote filter: start+1 through 23, then "00h".
@@ -360,7 +360,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Slide Apercu click"
-    Private Sub SlideApercu_Click()
+    Private Sub SlideApercu_Click() Handles SlideApercu.Click
         ' The heights 205 and 15 are also tested by the mouse-down and mouse-up handlers to choose
         ' the image. All three places must keep the same values.
         If ApercuPanel.Height = 205 Then
@@ -372,7 +372,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Slide Apercu mousedown"
-    Private Sub SlideApercu_mousedown()
+    Private Sub SlideApercu_mousedown() Handles SlideApercu.MouseDown
         If ApercuPanel.Height = 205 Then
             SlideApercu.BackgroundImage = My.Resources.slide_push
         Else
@@ -382,7 +382,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "slide apreçu mouseup"
-    Private Sub SlideApercu_mouseup()
+    Private Sub SlideApercu_mouseup() Handles SlideApercu.MouseUp
         If ApercuPanel.Height = 205 Then
             SlideApercu.BackgroundImage = My.Resources.slide_norm
         Else
@@ -392,7 +392,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Advanced Checked changed"
-    Private Sub Advanced_CheckedChanged()
+    Private Sub Advanced_CheckedChanged() Handles Advanced.CheckedChanged
         If Advanced.Checked = True Then
             LocalPlayTwo.Visible = False
             ' 205 shows the advanced panel and 25 collapses it; LocalPlayTwo is shown only when
@@ -406,7 +406,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "LocalSearch texchanged"
-    Private Sub LocalSearch_TextChanged()
+    Private Sub LocalSearch_TextChanged() Handles LocalSearch.Click
         ' Clears the placeholder on first edit. Setting Text raises TextChanged again with "",
         ' which does not match, so there is no loop.
         If LocalSearch.Text = "Recherche..." Then
@@ -427,35 +427,35 @@ Partial Public Class Form1
     ''' <summary>
     ''' Panning runs only while the button is held; the timer is stopped on mouse up.
     ''' </summary>
-    Private Sub PicHaut_MouseDown()
+    Private Sub PicHaut_MouseDown() Handles PicHaut.MouseDown
         PicHautTimer.Enabled = True
     End Sub
 
-    Private Sub PicHaut_MouseUp()
+    Private Sub PicHaut_MouseUp() Handles PicHaut.MouseUp
         PicHautTimer.Enabled = False
     End Sub
 
-    Private Sub PicBas_MouseDown()
+    Private Sub PicBas_MouseDown() Handles PicBas.MouseDown
         PicBasTimer.Enabled = True
     End Sub
 
-    Private Sub Picbas_MouseUp()
+    Private Sub Picbas_MouseUp() Handles PicBas.MouseUp
         PicBasTimer.Enabled = False
     End Sub
 
-    Private Sub Picgauche_MouseDown()
+    Private Sub Picgauche_MouseDown() Handles PicGauche.MouseDown
         PicGaucheTimer.Enabled = True
     End Sub
 
-    Private Sub Picgauche_MouseUp()
+    Private Sub Picgauche_MouseUp() Handles PicGauche.MouseUp
         PicGaucheTimer.Enabled = False
     End Sub
 
-    Private Sub Picdroite_MouseDown()
+    Private Sub Picdroite_MouseDown() Handles PicDroite.MouseDown
         PicDroiteTimer.Enabled = True
     End Sub
 
-    Private Sub Picdroite_MouseUp()
+    Private Sub Picdroite_MouseUp() Handles PicDroite.MouseUp
         PicDroiteTimer.Enabled = False
     End Sub
 
@@ -518,7 +518,7 @@ Partial Public Class Form1
 
 #Region "MultLansato Btn_click"
 
-    Private Sub MultLansato_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MultLansato_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultLansato_Btn.Click
         MultLansato_Check.Checked = True
         ' Calls the combo handler directly so the selection is applied at once.
         MultLansatoCombo_SelectedIndexChanged()
@@ -528,7 +528,7 @@ Partial Public Class Form1
 
 
 #Region "Zennerel_check checkedchanged"
-    Private Sub Zennerel_check_CheckedChanged()
+    Private Sub Zennerel_check_CheckedChanged() Handles Zennerel_check.CheckedChanged
         If Zennerel_check.Checked = True Then
             InfoPanel.Visible = False
             ZenneRel_Btn.Image = My.Resources.zennerel
@@ -550,8 +550,8 @@ Partial Public Class Form1
             If Directory.Exists(PhotoPathZenneRel) = False Then
                 Directory.CreateDirectory(PhotoPathZenneRel)
             End If
-            RecWatcher.Path = RecPathZenneRel
-            PhotoWatcher.Path = PhotoPathZenneRel
+            RecWatcher.Path = Path.GetFullPath(RecPathZenneRel)
+            PhotoWatcher.Path = Path.GetFullPath(PhotoPathZenneRel)
 
             OngletRight.TabPages.Remove(TabPage1)
             LoadEnregistrements()

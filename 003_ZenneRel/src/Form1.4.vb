@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region "Multinnova"
 
 #Region "Interface"
-    Private Sub Multinova_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Multinova_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultLansato_Check.CheckedChanged
 
         If MultLansato_Check.Checked = True Then
             InfoPanel.Visible = True
@@ -63,7 +63,7 @@ Partial Public Class Form1
         Zennerel_Dossier.Text = DossierEnregistrementsDialog.SelectedPath
 
         If Zennerel_check.Checked = True Then
-            RecWatcher.Path = Zennerel_Dossier.Text
+            RecWatcher.Path = Path.GetFullPath(Zennerel_Dossier.Text)
         End If
     End Sub
 
@@ -71,7 +71,8 @@ Partial Public Class Form1
         SaveConfBasic("SelectedPath", Zennerel_Dossier.Text)
 
         If Zennerel_check.Checked = True Then
-            RecWatcher.Path = Zennerel_Dossier.Text
+            RecWatcher.Path = Path.GetFullPath(Zennerel_Dossier.Text)
+            LoadEnregistrements()
         End If
     End Sub
 
@@ -195,15 +196,17 @@ Partial Public Class Form1
         Dim Shot As New ScreenShot.ScreenCapture
         Dim ImageCapturee As  _
         Bitmap = Shot.CaptureDeskTopRectangle(New Rectangle(ctd.Location.X + Location.X + 8, ctd.Location.Y + Location.Y + 28 + FileInfo.Height, ctd.Width, ctd.Height), ctd.Width, ctd.Height - FileInfo.Height)
-        ImageCapturee.Save(File, System.Drawing.Imaging.ImageFormat.Jpeg)
+        ' The full path: GDI+ under Mono takes the name as it is, without MONO_IOMAP.
+        ImageCapturee.Save(Path.GetFullPath(File), System.Drawing.Imaging.ImageFormat.Jpeg)
     End Sub
 
-    Private Sub Suppics_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Suppics_Click(sender As System.Object, e As System.EventArgs) Handles Suppics.Click
         If pictodel <> "" Then
             ' Every thumbnail and the preview image are disposed before the file is deleted.
             ' LoadPics then rebuilds the list.
             For Each Pic As Control In PicturesCol.Controls
                 Pic.BackgroundImage.Dispose()
+                Pic.BackgroundImage = Nothing
             Next
             PictureView.BackgroundImage.Dispose()
             PictureView.BackgroundImage = Nothing

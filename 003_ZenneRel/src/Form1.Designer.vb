@@ -590,7 +590,7 @@ Partial Class Form1
         Me.prev.Enabled = True
         Me.prev.Location = New System.Drawing.Point(0, 0)
         Me.prev.Name = "prev"
-        Me.prev.OcxState = CType(resources.GetObject("prev.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.prev.OcxState = CType(resources.GetObject("prev.OcxState"), AxCTDX9Lib.AxCTDx9.State)
         Me.prev.Size = New System.Drawing.Size(222, 205)
         Me.prev.TabIndex = 6
         '
@@ -1030,7 +1030,7 @@ Partial Class Form1
         Me.ctd.Location = New System.Drawing.Point(0, 0)
         Me.ctd.Margin = New System.Windows.Forms.Padding(0)
         Me.ctd.Name = "ctd"
-        Me.ctd.OcxState = CType(resources.GetObject("ctd.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.ctd.OcxState = CType(resources.GetObject("ctd.OcxState"), AxCTDX9Lib.AxCTDx9.State)
         Me.ctd.Size = New System.Drawing.Size(660, 479)
         Me.ctd.TabIndex = 2
         '
