@@ -23,6 +23,8 @@ Stabu's admin pages, with --stabu-port P, on its web port W (8 and the fourth di
 gives 81), for any host through http_proxy, and on 127.0.0.1:W itself (Mono does not send
 loopback addresses through http_proxy; a port below 1024 needs root):
   admin/login.htm              a login page
+  admin/peopleguest.lst        the stabu's guest list "U:W" (Welvifen's stabu light turns green
+                               when it holds the .in4's password)
   cgi-bin/admin_reboot.cgi     with HTTP Basic U:W prints "stabu reboot" and answers OK, else 401
 
 Conf server, with --confs DIR (a folder LOGIN-PASS per account, holding its .in4 files):
@@ -156,10 +158,13 @@ def stabu_web_port():
 
 
 def stabu_admin(handler, parts):
-    """The stabu's admin pages: the login page and the restart."""
+    """The stabu's admin pages: the login page, the guest list and the restart."""
     if parts == ["admin", "login.htm"]:
         handler.reply(200, b"<html><body><form action='login.cgi'>Login <input name='id'> "
                       b"Password <input name='pw' type='password'></form></body></html>\n", "text/html")
+        return True
+    if parts == ["admin", "peopleguest.lst"]:
+        handler.reply(200, ("%s:%s\n" % (ARGS.stabu_user, ARGS.stabu_password)).encode("utf-8"))
         return True
     if parts == ["cgi-bin", "admin_reboot.cgi"]:
         user = base64.b64encode(("%s:%s" % (ARGS.stabu_user, ARGS.stabu_password)).encode("utf-8")).decode()

@@ -165,7 +165,10 @@ Partial Public Class Controleur
     Function StringDownloader(ByVal url As String, ByVal pass As String, ByVal tmeout As Integer) As Boolean
         Dim req As HttpWebRequest = WebRequest.Create(New Uri(url))
         req.Timeout = tmeout
-        Dim str As String = (New StreamReader(CType(req.GetResponse, HttpWebResponse).GetResponseStream, System.Text.Encoding.GetEncoding("utf-8"))).ReadToEnd
+        ' Mono keeps the connection of a response left open, and times out past two of them.
+        Dim resp As WebResponse = req.GetResponse
+        Dim str As String = (New StreamReader(CType(resp, HttpWebResponse).GetResponseStream, System.Text.Encoding.GetEncoding("utf-8"))).ReadToEnd
+        resp.Close()
         StringDownloader = str.Contains(pass)
     End Function
 

@@ -27,7 +27,8 @@ Partial Public Class Controleur
 
         ' FileSystemWatcher.Path throws ArgumentException for a folder that does not exist, so the
         ' Confs folder must be created above this line.
-        Me.FileSystemWatch.Path = Application.StartupPath & "\Confs"
+        ' Mono watches a path with "\" without any event, hence the system's separator.
+        Me.FileSystemWatch.Path = (Application.StartupPath & "\Confs").Replace("\", IO.Path.DirectorySeparatorChar)
         assembli.Text = "v" & My.Application.Info.Version.ToString
 
         ' The default "Eltavik" is returned when the value is absent, so the alternate logos load

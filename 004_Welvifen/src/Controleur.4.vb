@@ -8,14 +8,14 @@ Partial Public Class Controleur
 
 #Region "LoadMeAuto **Auto Connect**"
     ''' <summary>
-    ''' Restores the last session: if the profile named by the "Identifiant" key in oldstate.my
+    ''' Restores the last session: if the profile named by the "AutoConnectIdent" key in oldstate.my
     ''' exists, it reloads the channel, site, stabu and camera from that profile and connects. The
     ''' update check and the server-check thread start whether or not a profile was found.
     ''' </summary>
     Public Function LoadMeAuto()
 
 #Region "Si Auto-connect -> Confs+Connect"
-        If File.Exists(Application.StartupPath & "\Confs\" & OldStateR("FORMS", "Identifiant", "String", Application.StartupPath & "\oldstate.my") & ".in4") Then
+        If File.Exists(Application.StartupPath & "\Confs\" & OldStateR("FORMS", "AutoConnectIdent", "String", Application.StartupPath & "\oldstate.my") & ".in4") Then
             ' Every profile read below builds its path from Identifiant_Combo.Text, so this
             ' selection decides which .in4 file they all use.
             Identifiant_Combo.SelectedItem = OldStateR("FORMS", "AutoConnectIdent", "String", Application.StartupPath & "\oldstate.my")
@@ -93,7 +93,7 @@ Partial Public Class Controleur
                 If CAMINITIATED = 4 Then CAMPUSHED = "04"
                 ' AdjustVideo runs before ConnectSvr, and only for the CTSV-MP4-4DD type.
                 Video.AdjustVideo()
-                Video.AxCTDx91.ConnectSvr(User, Pass, "", DnsDistante, Port, 1, VID, 1)
+                Video.AxCTDx91.ConnectSvr(User, Pass, "", DnsDistante, Port, 1, ci, 1)
             End If
         End If
 #End Region
@@ -187,11 +187,17 @@ Partial Public Class Controleur
     ''' </summary>
     Private Sub F_Main_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         e.Cancel = True
+        ' Application.Exit in CloseWelvifen raises this event again: under Mono, a second
+        ' CloseWelvifen from there hangs in End.
+        If QUITTING Then Exit Sub
         DeConnect()
         CloseWelvifen()
     End Sub
 
+    Dim QUITTING As Boolean
+
     Public Function CloseWelvifen()
+        QUITTING = True
         Sequence_Timer.Enabled = False
         Video.Playerstop()
 
@@ -426,6 +432,8 @@ Partial Public Class Controleur
     End Sub
 
     Private Sub CONNECTDECONNECT_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CONNECTDECONNECT_Btn.Click
+        ' Mono gives the right button's release to this button, not to the menu its press opened.
+        If TypeOf e Is MouseEventArgs AndAlso CType(e, MouseEventArgs).Button = MouseButtons.Right Then Exit Sub
         ' Any status above 1 is treated as connected or connecting and disconnects. Status 0 or 1
         ' starts a connection.
         If Video.AxCTDx91.GetCurStatus > 1 Then

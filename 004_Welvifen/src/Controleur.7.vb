@@ -514,12 +514,12 @@ Partial Public Class Controleur
         Dim sValeur As String
 
         ' InStr matches the name anywhere in the command line. The value is everything after the
-        ' name up to the end of the line, including the separating space. For "video a.avi conf
-        ' b.in4", "video" yields " a.avi conf b.in4".
+        ' name and the space after it up to the end of the line. For "video a.avi conf
+        ' b.in4", "video" yields "a.avi conf b.in4".
         iDebutParametre = InStr(Command, sNomParametre)        ' Cherche le parametre
         If iDebutParametre > 0 Then                            ' Si on l'a trouvé, alors
             iDebutValeur = InStr(iDebutParametre, Command, " ")   ' Cherche le debut de la valeur
-            sValeur = Mid(Command, iDebutParametre + Len(sNomParametre)) ' va chercher la valeur
+            sValeur = Mid(Command, iDebutParametre + Len(sNomParametre) + 1) ' va chercher la valeur
         Else                                                   ' Sinon c'est que le parametre n'a pas été trouvé
             sValeur = ""                                       ' Retourner une chaine vide
         End If

@@ -21,6 +21,7 @@ Partial Class RebootServ
     Private Sub InitializeComponent()
         Me.Infos = New System.Windows.Forms.Label
         Me.Fermer = New System.Windows.Forms.Button
+        Me.Redemarrer = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'Infos
@@ -37,6 +38,13 @@ Partial Class RebootServ
         Me.Fermer.Size = New System.Drawing.Size(75, 23)
         Me.Fermer.Text = "Fermer"
         '
+        'Redemarrer
+        '
+        Me.Redemarrer.Location = New System.Drawing.Point(184, 115)
+        Me.Redemarrer.Name = "Redemarrer"
+        Me.Redemarrer.Size = New System.Drawing.Size(75, 23)
+        Me.Redemarrer.Text = "Redémarrer"
+        '
         'RebootServ
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -45,6 +53,7 @@ Partial Class RebootServ
         Me.ClientSize = New System.Drawing.Size(350, 145)
         Me.Controls.Add(Me.Infos)
         Me.Controls.Add(Me.Fermer)
+        Me.Controls.Add(Me.Redemarrer)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "RebootServ"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -54,4 +63,5 @@ Partial Class RebootServ
     End Sub
     Friend WithEvents Infos As System.Windows.Forms.Label
     Friend WithEvents Fermer As System.Windows.Forms.Button
+    Friend WithEvents Redemarrer As System.Windows.Forms.Button
 End Class

@@ -9,7 +9,9 @@ Public Class UacStuff
     End Function
 
     Public Shared Sub RunAsAdmin(ByVal Fichier As String, ByVal Attendre As Boolean)
-        Dim info As New ProcessStartInfo(Fichier)
+        ' The callers join folder and name with "\". Mono starts the program from such a path but
+        ' then misses its folder and its .config (binding redirects), hence the system's separator.
+        Dim info As New ProcessStartInfo(Fichier.Replace("\", IO.Path.DirectorySeparatorChar))
         info.UseShellExecute = True
         info.Verb = "runas"
         Dim p As Process = Process.Start(info)

@@ -58,6 +58,8 @@ Public Class Video
     Public Sub MaximizeVideoOnLoad()
         WindowState = FormWindowState.Maximized
         Maximize.Enabled = False
+        ' Without a window manager (Mono under Xvfb) the state alone changes nothing.
+        If WindowState <> FormWindowState.Maximized Then Bounds = Screen.FromControl(Me).WorkingArea
         Normalize.BackgroundImage = My.Resources.smBtn
     End Sub
 
@@ -91,7 +93,7 @@ Public Class Video
 
     ''' <summary>With the magnet on, the controller follows this window, as it is followed.</summary>
     Private Sub MagnetWorks(ByVal sender As Object, ByVal e As EventArgs) Handles Me.LocationChanged
-        If MAGNET = True And WindowState = FormWindowState.Normal Then
+        If MAGNET = True And WindowState = FormWindowState.Normal And Maximize.Enabled Then
             If WHOMOVES = "NONE" Or WHOMOVES = "VIDEO" Then
                 WHOMOVES = "VIDEO"
                 Controleur.Location = New Point(Location.X + ClientSize.Width + 3, Location.Y)

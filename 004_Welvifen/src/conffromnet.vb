@@ -107,7 +107,8 @@ Public Class conffromnet
     Private Sub BackgroundDL_Done(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundDL.RunWorkerCompleted
         Dim Fichier As Array = Confs.Split(";")
         If IO.File.Exists(Application.StartupPath & "\Confs\" & Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4) & ".in4") Then
-            Controleur.Identifiant_Combo.SelectedItem = Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4)
+            ' Mono clears the selection for a name not (yet) in the list, where .NET leaves it as it is.
+            If Controleur.Identifiant_Combo.Items.Contains(Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4)) Then Controleur.Identifiant_Combo.SelectedItem = Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4)
             MsgBox("Téléchargement réussi! " & vbCrLf & DlProgress.Maximum - 2 & " identifiant(s) téléchargé(s)...", MsgBoxStyle.Information)
             pass.Text = ""
             login.Text = ""
@@ -115,7 +116,7 @@ Public Class conffromnet
             Controleur.Stabu_Combo.Items.Clear()
             Controleur.Site_Combo.Items.Clear()
             Controleur.PopulateIdentifiant()
-            If Controleur.Identifiant_Combo.Items.Count > 1 Then
+            If Controleur.Identifiant_Combo.Items.Count > 0 Then
                 Controleur.Identifiant_Combo.SelectedIndex = 0
             End If
             Controleur.FileSystemWatch.EnableRaisingEvents = True

@@ -41,6 +41,8 @@ Public Class config
 
     Private Sub ManetteActive_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ManetteActive.Click
         Controleur.MA = ManetteActive.Checked
+        ' ProgressBarInfo only turns the joystick on; off is applied here.
+        If ManetteActive.Checked = False Then Controleur.JoyTimer.Enabled = False
         Controleur.OldStateW("FORMS", "Manette", ManetteActive.Checked)
     End Sub
 

@@ -8,7 +8,8 @@
  *   enclosing quotes, default when missing, value cut to nSize-1; writing keeps every other
  *   line of the file). Backslashes in the file name become slashes, as Mono's MONO_IOMAP does.
  * user32: GetKeyState (X server key map), GetForegroundWindow (the X client window of the
- *   focused top-level window, i.e. a Mono Form's Handle), ReleaseCapture, SendMessageA,
+ *   focused top-level window, i.e. a Mono Form's Handle), ReleaseCapture, SendMessageA (only
+ *   WM_NCLBUTTONDOWN with HTCAPTION: the window follows the pointer while button 1 is down),
  *   ShowCursor (counter only).
  * winmm: joyGetPosEx, joySetCapture, joyReleaseCapture. Joystick 0 is read from the text file
  *   named by the environment variable WELVIFEN_JOYSTICK, read again on every call. One value a
@@ -26,6 +27,7 @@
 #include <strings.h>
 #include <stdint.h>
 #include <pthread.h>
+#include <unistd.h>
 #include <X11/Xlib.h>
 #include <X11/keysym.h>
 
@@ -394,8 +396,36 @@ int ReleaseCapture(void)
     return 1;
 }
 
+/* WM_NCLBUTTONDOWN (0xA1) with HTCAPTION (2), sent after ReleaseCapture, makes Windows move the
+   window with the pointer until the left button is released: here the top-level X window of
+   hwnd follows the pointer while button 1 is down (the caller waits, as on Windows). */
 int SendMessageA(void *hwnd, unsigned int msg, uintptr_t wparam, intptr_t lparam)
 {
+    Window w = (Window)(uintptr_t)hwnd, root, parent, child, *kids = NULL;
+    unsigned int nk, mask;
+    int x0, y0, x, y, wx, wy;
+    XWindowAttributes a;
+
+    if (msg != 0xA1 || wparam != 2) return 0;
+    pthread_mutex_lock(&x_lock);
+    Display *d = display();
+    if (d) {
+        while (XQueryTree(d, w, &root, &parent, &kids, &nk)) {   /* up to the top-level */
+            if (kids) XFree(kids);
+            kids = NULL;
+            if (parent == root || parent == None) break;
+            w = parent;
+        }
+        if (XGetWindowAttributes(d, w, &a) &&
+            XQueryPointer(d, root, &root, &child, &x0, &y0, &wx, &wy, &mask)) {
+            while (XQueryPointer(d, root, &root, &child, &x, &y, &wx, &wy, &mask) && (mask & Button1Mask)) {
+                XMoveWindow(d, w, a.x + x - x0, a.y + y - y0);
+                XFlush(d);
+                usleep(10000);
+            }
+        }
+    }
+    pthread_mutex_unlock(&x_lock);
     return 0;
 }
 
