@@ -22,7 +22,6 @@ and port (through http_proxy):
 Stabu's admin pages, with --stabu-port P, on its web port W (8 and the fourth digit of P: 19111
 gives 81), for any host through http_proxy, and on 127.0.0.1:W itself (Mono does not send
 loopback addresses through http_proxy; a port below 1024 needs root):
-  admin/login.htm              a login page
   admin/peopleguest.lst        the stabu's guest list "U:W" (Welvifen's stabu light turns green
                                when it holds the .in4's password)
   cgi-bin/admin_reboot.cgi     with HTTP Basic U:W prints "stabu reboot" and answers OK, else 401
@@ -91,8 +90,6 @@ class Handler(http.server.BaseHTTPRequestHandler):
             return
         self.reply(404, b"not found")
 
-    do_HEAD = do_GET
-
 
 STABU_OPEN = set()
 STABU_LOCK = threading.Lock()
@@ -158,11 +155,7 @@ def stabu_web_port():
 
 
 def stabu_admin(handler, parts):
-    """The stabu's admin pages: the login page, the guest list and the restart."""
-    if parts == ["admin", "login.htm"]:
-        handler.reply(200, b"<html><body><form action='login.cgi'>Login <input name='id'> "
-                      b"Password <input name='pw' type='password'></form></body></html>\n", "text/html")
-        return True
+    """The stabu's admin pages: the guest list and the restart."""
     if parts == ["admin", "peopleguest.lst"]:
         handler.reply(200, ("%s:%s\n" % (ARGS.stabu_user, ARGS.stabu_password)).encode("utf-8"))
         return True

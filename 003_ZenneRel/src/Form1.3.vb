@@ -205,6 +205,8 @@ Partial Public Class Form1
     ''' items, it restores the controls instead.
     ''' </summary>
     Private Sub BackgroundDL() Handles dlclient.DownloadFileCompleted
+        ' STOP set the caption back: the cancelled download starts no further file.
+        If TelechArchive.Text = "TELECHARGER" Then Exit Sub
         ' Equivalent to DlNr < selected count, since DlNr is zero-based.
         If DlNr + 1 < DistantListAffiche.SelectedItems.Count Or DlNr + 1 = DistantListAffiche.SelectedItems.Count Then
             ' Indexes VraieListeFichiers by the same position as the displayed selection. This
@@ -297,6 +299,7 @@ Partial Public Class Form1
             DistantTous.Enabled = True
             DistantListAffiche.Enabled = True
             TelechArchive.Text = "TELECHARGER"
+            dlclient.CancelAsync()
         End If
     End Sub
 #End Region

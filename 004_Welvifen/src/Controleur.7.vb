@@ -309,6 +309,8 @@ Partial Public Class Controleur
             Identifiant_Combo.Enabled = False
             Stabu_Combo.Enabled = False
             Site_Combo.Enabled = False
+            ' Mono leaves the keys with a disabled combo (Windows moves the focus away): the arrows would change it.
+            Me.Focus()
 
 
         Else

@@ -159,6 +159,7 @@ Partial Class Video
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(640, 504)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.HiResLoRes)
         Me.Controls.Add(Me.Targettop)
         Me.Controls.Add(Me.ConnectedState)

@@ -8,11 +8,11 @@
 //   the commands go to the stabu as one text line each: "NAME arg1 arg2 ...".
 //   Player: a recording is a text file, one line per frame, played at 10 frames/s times speed;
 //   PlayStopped fires at its end.
-//   Picture: state, address, volumes and the current frame painted as text on the host.
+//   Picture: state, address, volumes and the current frame painted as text on the host; a double
+//   click on it raises LButtonDblClk.
 using System;
 using System.Diagnostics;
 using System.Drawing;
-using System.Drawing.Imaging;
 using System.IO;
 using System.Net;
 using System.Net.Sockets;
@@ -51,26 +51,6 @@ namespace AxCTDX9Lib
             timer.Tick += Tick;
             host.Paint += (s, e) => Draw(e.Graphics, host.ClientRectangle);
             host.DoubleClick += (s, e) => { if (Sink != null) Sink.LButtonDblClk(); };
-            host.MouseDown += (s, e) =>
-            {
-                if (Sink == null) return;
-                Sink.MouseDown(VbButton(e), VbShift(), e.X, e.Y);
-                if (e.Button == MouseButtons.Left) Sink.LButtonDown();
-                if (e.Button == MouseButtons.Right) Sink.RButtonDown();
-            };
-            host.MouseUp += (s, e) => { if (Sink != null) Sink.MouseUp(VbButton(e), VbShift(), e.X, e.Y); };
-            host.MouseWheel += (s, e) => { if (Sink != null) Sink.MouseWheelSHN(VbButton(e), VbShift(), (short)e.Delta, e.X, e.Y); };
-        }
-
-        private static short VbButton(MouseEventArgs e)
-        {
-            return (short)((e.Button == MouseButtons.Left ? 1 : 0) | (e.Button == MouseButtons.Right ? 2 : 0) | (e.Button == MouseButtons.Middle ? 4 : 0));
-        }
-
-        private static short VbShift()
-        {
-            Keys k = Control.ModifierKeys;
-            return (short)(((k & Keys.Shift) != 0 ? 1 : 0) | ((k & Keys.Control) != 0 ? 2 : 0) | ((k & Keys.Alt) != 0 ? 4 : 0));
         }
 
         /// <summary>Runs a on the UI thread unless the connection it belongs to has ended.</summary>
@@ -282,22 +262,6 @@ namespace AxCTDX9Lib
             host.Invalidate();
         }
 
-        public bool SaveToJPEG(string path)
-        {
-            return SaveToImage(path, 0);
-        }
-
-        public bool SaveToImage(string sPath, short nImageMode)
-        {
-            using (Bitmap b = new Bitmap(Math.Max(1, host.Width), Math.Max(1, host.Height)))
-            {
-                using (Graphics g = Graphics.FromImage(b))
-                    Draw(g, new Rectangle(0, 0, b.Width, b.Height));
-                b.Save(sPath, ImageFormat.Jpeg);
-            }
-            return true;
-        }
-
         private void Draw(Graphics g, Rectangle r)
         {
             g.FillRectangle(Brushes.Black, r);
@@ -359,6 +323,8 @@ namespace AxCTDX9Lib
         public bool SaveToBMPMem(ref short pPoint) { throw new NotSupportedException("SaveToBMPMem"); }
         public bool SaveToBMPSizeCutFile(int biWidth, int biHeight, string filename) { throw new NotSupportedException("SaveToBMPSizeCutFile"); }
         public bool SaveToBMPSizeCutMem(int biWidht, int biHeight, ref short pPoint) { throw new NotSupportedException("SaveToBMPSizeCutMem"); }
+        public bool SaveToImage(string sPath, short nImageMode) { throw new NotSupportedException("SaveToImage"); }
+        public bool SaveToJPEG(string path) { throw new NotSupportedException("SaveToJPEG"); }
         public void SensorMotionEvent(short disp, int actionTime, int S_stopTime, int M_stopTime) { throw new NotSupportedException("SensorMotionEvent"); }
         public void SensorMotionEventStop(string select, short num) { throw new NotSupportedException("SensorMotionEventStop"); }
         public bool SetAudioEncodeFilePlay(short mode, string filename, float soundvol) { throw new NotSupportedException("SetAudioEncodeFilePlay"); }

@@ -9,8 +9,7 @@
  *   line of the file). Backslashes in the file name become slashes, as Mono's MONO_IOMAP does.
  * user32: GetKeyState (X server key map), GetForegroundWindow (the X client window of the
  *   focused top-level window, i.e. a Mono Form's Handle), ReleaseCapture, SendMessageA (only
- *   WM_NCLBUTTONDOWN with HTCAPTION: the window follows the pointer while button 1 is down),
- *   ShowCursor (counter only).
+ *   WM_NCLBUTTONDOWN with HTCAPTION: the window follows the pointer while button 1 is down).
  * winmm: joyGetPosEx, joySetCapture, joyReleaseCapture. Joystick 0 is read from the text file
  *   named by the environment variable WELVIFEN_JOYSTICK, read again on every call. One value a
  *   line, name then number (decimal, or 0x hex), names without case, '#' starts a comment:
@@ -126,7 +125,7 @@ static int copy_out(char *out, int size, const char *src, size_t n)
 int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
                              char *out, int size, const char *file)
 {
-    size_t len, pos = 0, got = 0;
+    size_t len, pos = 0;
     char *buf;
     struct line l;
     int in = 0, found = 0;
@@ -134,36 +133,6 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
     if (!out || size <= 0) return 0;
     buf = load(file, &len);
     if (!def) def = "";
-
-    if (!app || !key) {
-        /* List of section names (app NULL) or of the section's keys (key NULL), each one
-           NUL-terminated, the list ended by one more NUL. Too long: cut, return size-2. */
-        while (buf && next_line(buf, len, &pos, &l)) {
-            if (l.kind == L_SECTION) {
-                if (app && found) break;
-                in = app && same(l.name, l.nlen, app);
-                found |= in;
-            }
-            if ((!app && l.kind == L_SECTION) || (in && l.kind == L_KEY)) {
-                if (size < 3 || got + l.nlen + 1 > (size_t)size - 1) {
-                    if (size >= 2) {
-                        if (got < (size_t)size - 2)
-                            memcpy(out + got, l.name, size - 2 - got);
-                        out[size - 2] = 0;
-                    }
-                    out[size - 1] = 0;
-                    free(buf);
-                    return size >= 2 ? size - 2 : 0;
-                }
-                memcpy(out + got, l.name, l.nlen);
-                got += l.nlen;
-                out[got++] = 0;
-            }
-        }
-        out[got] = 0;
-        free(buf);
-        return (int)got;
-    }
 
     while (buf && next_line(buf, len, &pos, &l)) {
         if (l.kind == L_SECTION) {
@@ -184,33 +153,26 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
     return copy_out(out, size, def, len);
 }
 
-/* Declared "As Long" by the callers: 64-bit result, nonzero on success. NULL key deletes the
-   section, NULL value deletes the key. */
+/* Declared "As Long" by the callers: 64-bit result, nonzero on success. */
 long long WritePrivateProfileStringA(const char *app, const char *key, const char *val,
                                      const char *file)
 {
-    size_t len, pos = 0, sec_start = 0, sec_end, after = 0;
+    size_t len, pos = 0, after = 0;
     char *buf, *path;
     const char *nl;
     struct line l, kl;
     int in = 0, found = 0, kfound = 0;
     FILE *f;
 
-    if (!app || !file) return 0;
     buf = load(file, &len);
-    if (!buf && (!key || !val)) return 1;
-    sec_end = len;
     nl = (!buf || len == 0 || memmem(buf, len, "\r\n", 2)) ? "\r\n" : "\n";
 
     while (buf && next_line(buf, len, &pos, &l)) {
         if (l.kind == L_SECTION) {
-            if (found) { sec_end = l.start; break; }
-            if ((in = found = same(l.name, l.nlen, app))) {
-                sec_start = l.start;
-                after = l.next;
-            }
+            if (found) break;
+            if ((in = found = same(l.name, l.nlen, app))) after = l.next;
         } else if (in) {
-            if (key && !kfound && l.kind == L_KEY && same(l.name, l.nlen, key)) {
+            if (!kfound && l.kind == L_KEY && same(l.name, l.nlen, key)) {
                 kfound = 1;
                 kl = l;
             }
@@ -223,25 +185,15 @@ long long WritePrivateProfileStringA(const char *app, const char *key, const cha
     free(path);
     if (!f) { free(buf); return 0; }
     const char *app_t = app, *key_t = key;
-    size_t app_n = strlen(app), key_n = key ? strlen(key) : 0;
+    size_t app_n = strlen(app), key_n = strlen(key);
     trim(&app_t, &app_n);
-    if (key) trim(&key_t, &key_n);
+    trim(&key_t, &key_n);
 
-    if (!key) {                                  /* delete the section */
-        if (found) {
-            fwrite(buf, 1, sec_start, f);
-            fwrite(buf + sec_end, 1, len - sec_end, f);
-        } else if (buf) fwrite(buf, 1, len, f);
-    } else if (kfound) {                         /* replace or delete the key's line */
+    if (kfound) {                                /* replace the key's line */
         fwrite(buf, 1, kl.start, f);
-        if (val) {
-            fwrite(kl.name, 1, kl.nlen, f);
-            fprintf(f, "=%s", val);
-            fwrite(buf + kl.end, 1, kl.next - kl.end, f);  /* its own line end */
-        }
-        fwrite(buf + kl.next, 1, len - kl.next, f);
-    } else if (!val) {                           /* no such key to delete */
-        if (buf) fwrite(buf, 1, len, f);
+        fwrite(kl.name, 1, kl.nlen, f);
+        fprintf(f, "=%s", val);
+        fwrite(buf + kl.end, 1, len - kl.end, f);   /* its own line end and the rest */
     } else if (found) {                          /* new key at the end of the section */
         fwrite(buf, 1, after, f);
         if (after > 0 && buf[after - 1] != '\n') fputs(nl, f);
@@ -427,13 +379,6 @@ int SendMessageA(void *hwnd, unsigned int msg, uintptr_t wparam, intptr_t lparam
     }
     pthread_mutex_unlock(&x_lock);
     return 0;
-}
-
-static int cursor_count;
-
-int ShowCursor(int show)
-{
-    return show ? ++cursor_count : --cursor_count;
 }
 
 /* ---------------------------------------------------------------- winmm: joystick */

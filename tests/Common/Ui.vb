@@ -43,6 +43,15 @@ Public Module Ui
         Return texts.ToString()
     End Function
 
+    ''' <summary>Runs xdotool with args; returns what it printed, trimmed.</summary>
+    Public Function Xdotool(ByVal args As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim said = p.StandardOutput.ReadToEnd().Trim()
+            p.WaitForExit()
+            Return said
+        End Using
+    End Function
+
     ''' <summary>Raises a control's event as a user would, through its protected On* method.</summary>
     Public Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
         Dim m As MethodInfo = GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic)

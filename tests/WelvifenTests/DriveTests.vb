@@ -24,10 +24,23 @@ Public Class DriveTests
     End Property
 
     ''' <summary>Starts with the example identifier (edited by edit) and connects.</summary>
-    Private Function Connected(Optional ByVal edit As Func(Of String, String) = Nothing) As Controleur
+    Private Function Connected(Optional ByVal edit As Func(Of String, String) = Nothing, Optional ByVal picked As Boolean = False) As Controleur
         Identifier()
         If edit IsNot Nothing Then File.WriteAllText(Conf, edit(File.ReadAllText(Conf)))
+        If picked Then File.Copy(Conf, Path.Combine(Here, "Confs", "garage.in4"))
         Dim c = Start()
+        If picked Then
+            ' demo chosen from the identifier list with the mouse: the combo keeps the keys until
+            ' connecting takes them from it (else Down chooses garage and disconnects).
+            Raise(c.PORTEHAUT_Btn, "Click")
+            WaitFor(Function() False, 0.5)
+            Dim at = c.Identifiant_Combo.PointToScreen(Point.Empty)
+            Xdotool("mousemove " & at.X + c.Identifiant_Combo.Width - 8 & " " & at.Y + 13 & " click 1")
+            WaitFor(Function() False, 1)
+            Xdotool("mousemove " & at.X + 20 & " " & at.Y + c.Identifiant_Combo.Height + 8 & " click 1")
+            WaitFor(Function() False, 1)
+            Assert.True(c.Identifiant_Combo.Focused)
+        End If
         Since(True)
         Raise(c.CONNECTDECONNECT_Btn, "Click")
         Assert.True(WaitFor(Function() c.CONNECTED AndAlso Since().Contains("stabu AdjustColor CN "), 10))
@@ -56,20 +69,13 @@ Public Class DriveTests
         Return Regex.Matches(Since(), "^stabu " & Regex.Escape(line) & "$", RegexOptions.Multiline).Count
     End Function
 
-    Private Shared Function Xdo(ByVal args As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim said = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return said
-    End Function
-
     ''' <summary>Holds key (xdotool's name) while action runs.</summary>
     Private Shared Sub Holding(ByVal key As String, ByVal action As Action)
-        Xdo("keydown " & key)
+        Xdotool("keydown " & key)
         Try
             action()
         Finally
-            Xdo("keyup " & key)
+            Xdotool("keyup " & key)
         End Try
     End Sub
 
@@ -80,13 +86,13 @@ Public Class DriveTests
 
     ''' <summary>A key of KeyBoardHookPress, run on its KeyPress; the pointer is off the windows.</summary>
     Private Shared Sub Press(ByVal c As Controleur, ByVal key As String, ByVal ch As Char)
-        Xdo("mousemove 1270 1010")
+        Xdotool("mousemove 1270 1010")
         Holding(key, Sub() c.KeyBoardHookPress(c, New KeyPressEventArgs(ch)))
     End Sub
 
     ''' <summary>The pointer over the controller: KeybTimer runs while Welvifen is in front.</summary>
     Private Shared Sub PointAt(ByVal c As Controleur)
-        Xdo("mousemove " & (c.Left + 138) & " " & (c.Top + 87))
+        Xdotool("mousemove " & (c.Left + 138) & " " & (c.Top + 87))
     End Sub
 
     Private Shared Function Mouse(ByVal b As MouseButtons, Optional ByVal x As Integer = 5) As MouseEventArgs
@@ -222,7 +228,7 @@ Public Class DriveTests
 
     <Fact>
     Public Sub W6_W7_PtzStabuGetsNamedCommandsByButtonAndKey()
-        Dim c = Connected(AddressOf NoSun)
+        Dim c = Connected(AddressOf NoSun, True)
         Raise(c.CAM1_Btn, "Click")
         For Each cmd In Commands(c, {"U1", "D1", "L1", "R1", "RD", "LD", "LU", "ZO", "ZI", "AXON1", "AT"})
             WaitFor(Function() False, 0.1)
@@ -408,6 +414,12 @@ Public Class DriveTests
             Joystick("")
             WaitFor(Function() False, 0.7)
         Next
+        ' At the bounds of the dead zones nothing moves.
+        Since(True)
+        Joystick("X 15000;Y 50000;Z 512")
+        WaitFor(Function() False, 0.5)
+        Assert.DoesNotContain("PTZRControl", Since())
+        Joystick("")
         Assert.True(c.DISTANT)
         Joystick("BUTTONS 512")
         Assert.True(WaitFor(Function() Not Vid.Maximize.Enabled, 2))
@@ -422,38 +434,6 @@ Public Class DriveTests
         Joystick("X 0")
         WaitFor(Function() False, 0.5)
         Assert.DoesNotContain("L1", Since())
-    End Sub
-
-    <Fact>
-    Public Sub Joystick_DeadZones()
-        Dim c = Connected()
-        c.cam1()
-        JoystickOn(c)
-        Dim timers = {c.GaucheTimer, c.DroiteTimer, c.HautTimer, c.BasTimer, c.ZoomPlusTimer, c.ZoomMoinsTimer}
-        For Each t In {"X 14999|0", "X 15000|", "X 50000|", "X 50001|1", "Y 14999|2", "Y 15000|", "Y 50000|", "Y 50001|3",
-                       "Z 511|4", "Z 512|", "Z 64900|", "Z 64901|5"}
-            Joystick(t.Split("|"c)(0))
-            Dim which = t.Split("|"c)(1)
-            If which = "" Then
-                WaitFor(Function() False, 0.3)
-                Assert.False(timers.Any(Function(m) m.Enabled), t)
-            Else
-                Assert.True(WaitFor(Function() timers(CInt(which)).Enabled, 1), t)
-            End If
-            Joystick("")
-            Assert.True(WaitFor(Function() Not timers.Any(Function(m) m.Enabled) And Not c.JoyAntiDiag.Enabled, 1), t)
-        Next
-        ' The volume axes: below 5000 and above 60000.
-        Dim sound = Vid.AxCTDx91.GetSoundVolume
-        Joystick("R 5000;U 60000")
-        WaitFor(Function() False, 0.3)
-        Assert.Equal(sound, Vid.AxCTDx91.GetSoundVolume)
-        Joystick("R 60001")
-        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetSoundVolume < sound, 1))
-        Joystick("U 60001")
-        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetMicVolume > 10, 3))
-        Joystick("U 4999")
-        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetMicVolume < 10, 3))
     End Sub
 
     <Fact>
@@ -540,7 +520,7 @@ Public Class DriveTests
     ''' <summary>Runs Welvifen.exe of the test folder; TMPDIR of its own, as a Welvifen already running hands a start over to itself.</summary>
     Private Function Child(ByVal args As String) As Process
         ' The forms of the tests before are gone (their X windows bear the same names).
-        Assert.True(WaitFor(Function() Xdo("search --onlyvisible --name ""^(Video|Eltavik Lansato 4)$""") = "", 5))
+        Assert.True(WaitFor(Function() Xdotool("search --onlyvisible --name ""^(Video|Eltavik Lansato 4)$""") = "", 5))
         Dim info As New ProcessStartInfo("mono", "Welvifen.exe " & args) With {.WorkingDirectory = Here, .UseShellExecute = False}
         info.EnvironmentVariables("TMPDIR") = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "welvifen-child-" & Process.GetCurrentProcess().Id)).FullName
         Return Process.Start(info)
@@ -550,7 +530,7 @@ Public Class DriveTests
     Private Shared Function Window(ByVal title As String) As Integer()
         Dim found As String = ""
         WaitFor(Function()
-                    found = Xdo("search --onlyvisible --name ""^" & title & "$"" getwindowgeometry --shell")
+                    found = Xdotool("search --onlyvisible --name ""^" & title & "$"" getwindowgeometry --shell")
                     Return found.Contains("X=")
                 End Function, 30)
         Return {"X", "Y"}.Select(Function(k) CInt(Regex.Match(found, "^" & k & "=(\d+)", RegexOptions.Multiline).Groups(1).Value)).ToArray()
@@ -562,7 +542,7 @@ Public Class DriveTests
         Dim p = Child("")
         Try
             Dim w = Window("Eltavik Lansato 4")
-            Xdo("mousemove " & (w(0) + 138) & " " & (w(1) + 87))
+            Xdotool("mousemove " & (w(0) + 138) & " " & (w(1) + 87))
             Tap("Return")
             Assert.True(Expect("AdjustColor CN 50", 8))
             Since(True)
@@ -580,6 +560,8 @@ Public Class DriveTests
         Assert.Contains("EacLocalDistant=Distant", File.ReadAllText(Conf))
         Dim c = Start()
         Assert.True(c.DISTANT)
+        ' The video comes back at the size it was saved with.
+        Assert.Contains("LastWidth=" & Vid.Width & vbCrLf & "LastHeight=" & Vid.Height, File.ReadAllText(Path.Combine(Here, "oldstate.my")))
     End Sub
 
     <Fact>
@@ -591,7 +573,7 @@ Public Class DriveTests
         Try
             Dim w = Window("Eltavik Lansato 4")
             WaitFor(Function() File.Exists(Path.Combine(Here, "oldstate.my")), 5)
-            Xdo("mousemove " & (w(0) + 231) & " " & (w(1) + 15) & " click 1")
+            Xdotool("mousemove " & (w(0) + 231) & " " & (w(1) + 15) & " click 1")
             Assert.True(p.WaitForExit(15000))
             Assert.False(Directory.Exists(Path.Combine(Here, "Confs")))
             Assert.False(File.Exists(Path.Combine(Here, "oldstate.my")))

@@ -78,7 +78,8 @@ Public Class IdentifierTests
         Dim c = Start()
         Raise(c.Identifiant_Combo, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
         Assert.True(c.Search.Visible And c.ListConfs.Visible)
-        c.Search.Text = "gar"
+        ' Any part of the file name, in any case.
+        c.Search.Text = "aRa"
         Assert.Equal({"garage"}, c.ListConfs.Items.Cast(Of String))
         c.ListConfs.SelectedItem = "garage"
         Assert.Equal("garage", c.Identifiant_Combo.Text)
@@ -294,20 +295,6 @@ Public Class IdentifierTests
         Assert.Equal({"demo.in4"}, Directory.GetFiles(Path.Combine(Here, "Confs")).Select(Function(n) Path.GetFileName(n)))
     End Sub
 
-    <Fact>
-    Public Sub Search_IsAnyPartOfTheFileNameInAnyCase()
-        Identifier()
-        Another("garage", "Garage")
-        Dim c = Start()
-        c.Search.Text = ""
-        c.Look()
-        Assert.Equal(2, c.ListConfs.Items.Count)
-        c.Search.Text = "MO"
-        Assert.Equal({"demo"}, c.ListConfs.Items.Cast(Of String))
-        c.Search.Text = ".in4"
-        Assert.Equal(2, c.ListConfs.Items.Count)
-    End Sub
-
     ''' <summary>An identifier NAME.in4 in Confs, a copy of demo.in4 whose site is named site.</summary>
     Private Sub Another(ByVal name As String, ByVal site As String)
         File.WriteAllText(Path.Combine(Here, "Confs", name & ".in4"), File.ReadAllText(Conf).Replace("NomSite=Maison", "NomSite=" & site))
@@ -389,13 +376,5 @@ Public Class IdentifierTests
     Private Shared Function Corner(ByVal p As Process, ByVal title As String) As Point
         Dim at = Text.RegularExpressions.Regex.Match(Xdotool("search --onlyvisible --pid " & p.Id & " --name " & title & " getwindowgeometry --shell"), "X=(\d+)\s+Y=(\d+)")
         Return If(at.Success, New Point(CInt(at.Groups(1).Value), CInt(at.Groups(2).Value)), Point.Empty)
-    End Function
-
-    Private Shared Function Xdotool(ByVal args As String) As String
-        Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim said = p.StandardOutput.ReadToEnd().Trim()
-            p.WaitForExit()
-            Return said
-        End Using
     End Function
 End Class

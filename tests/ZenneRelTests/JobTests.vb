@@ -76,6 +76,7 @@ Public Class JobTests
     Public Sub Z4_PlaysTheSelectionOneAfterTheOtherWithEveryControl()
         Recording(A, 12)
         Recording(B, 30)
+        Photo("x_3.jpg")
         Dim f = Start()
         f.OngletRight.SelectedTab = f.TabPage2
         f.LocalFileList.SetSelected(0, True)
@@ -110,7 +111,8 @@ Public Class JobTests
         f.PlayerMute.PerformClick()
         Assert.Equal(1, f.ctd.GetSoundMute())
         f.PlayerPhoto.PerformClick()
-        Assert.True(File.Exists(Path.Combine(Pics, B & "_0.jpg")))
+        ' The number after the highest in the folder.
+        Assert.True(File.Exists(Path.Combine(Pics, B & "_4.jpg")))
         f.PlayerStop.PerformClick()
         Assert.Equal({"Stoppé", "0"}, {f.PlayerState.Text, CStr(f.ctd.GetPlayPos())})
     End Sub

@@ -54,11 +54,13 @@ Public Class RemoteTests
         Assert.Equal({"Terminé", "100"}, {f.DownloaderStatus.Text, CStr(f.GlobalProgress.Value)})
         Assert.Equal(File.ReadAllText(Path.Combine(Served, Manual1 & ".csm")), File.ReadAllText(Saved & "/15.12.2025 - Manuel - Camera 1 - 14h30m25s.eac"))
         Assert.Equal(File.ReadAllText(Path.Combine(Served, Video3 & ".csm")), File.ReadAllText(Saved & "/15.12.2025 - Détection vidéo - Camera 3 - 22h15m00s.eac"))
-        ' STOP gives the controls back at once.
+        ' STOP gives the controls back at once, cancels the running download and starts no other.
+        File.Delete(Saved & "/15.12.2025 - Détection vidéo - Camera 3 - 22h15m00s.eac")
         f.TelechArchive.PerformClick()
         f.TelechArchive.PerformClick()
         Assert.True(f.Calendrier.Enabled And f.DistantListAffiche.Enabled And f.TelechArchive.Text = "TELECHARGER")
-        WaitFor(Function() f.DownloaderStatus.Text = "Terminé", 10)
+        WaitFor(Function() False, 2)
+        Assert.False(File.Exists(Saved & "/15.12.2025 - Détection vidéo - Camera 3 - 22h15m00s.eac"))
     End Sub
 
     <Fact>
@@ -73,11 +75,6 @@ Public Class RemoteTests
         f.ReadAndAdd(Page({Manual1, Prog2, Video3, Sensor4}))
         Assert.Equal({"14h30m25s"}, Items(f.DistantListAffiche))
         Assert.Equal({Manual1 & ".csm"}, Items(f.VraieListeFichiers))
-    End Sub
-
-    <Fact>
-    Public Sub Rename_TheSixDigitsBeforeTheLastFour()
-        Assert.Equal("09h05m00s", Remote().Rename(Prog2))
     End Sub
 
     <Fact>

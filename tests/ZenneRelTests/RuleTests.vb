@@ -46,17 +46,4 @@ Public Class RuleTests
         Pick(f.LocalCamNr, "Camera 3")
         Assert.Equal({names(3)}, Items(f.LocalFileList))
     End Sub
-
-    <Fact>
-    Public Sub PhotoNumbering_TheNextNumberAfterTheHighestInTheFolder()
-        Recording("15.12.2025 - Manuel - Camera 1 - 10h00m00s")
-        Photo("a_0.jpg")
-        Photo("b_3.jpg")
-        Dim f = Start()
-        f.OngletRight.SelectedTab = f.TabPage2
-        f.LocalFileList.SetSelected(0, True)
-        f.LocalPlayTwo.PerformClick()
-        f.PlayerPhoto.PerformClick()
-        Assert.True(File.Exists(Path.Combine(Pics, "15.12.2025 - Manuel - Camera 1 - 10h00m00s_4.jpg")))
-    End Sub
 End Class
