@@ -270,7 +270,7 @@ Public Class DriveTests
         Assert.True(WaitFor(Function() Since() = "stabu PTZRControl RD" & vbLf & "stabu PTZRControl LD" & vbLf, 2), Since())
         Since(True)
         Raise(c, "MouseClick", Mouse(MouseButtons.Middle))
-        Assert.True(WaitFor(Function() Count("PTZRControl LD") = 60, 10))
+        Assert.True(WaitFor(Function() Count("PTZRControl LD") >= 60, 20))
         WaitFor(Function() False, 0.3)
         Assert.Equal(60, Count("PTZRControl LD"))
     End Sub
@@ -531,7 +531,7 @@ Public Class DriveTests
         Dim found As String = ""
         WaitFor(Function()
                     found = Xdotool("search --onlyvisible --name ""^" & title & "$"" getwindowgeometry --shell")
-                    Return found.Contains("X=")
+                    Return Regex.IsMatch(found, "^X=\d+", RegexOptions.Multiline)
                 End Function, 30)
         Return {"X", "Y"}.Select(Function(k) CInt(Regex.Match(found, "^" & k & "=(\d+)", RegexOptions.Multiline).Groups(1).Value)).ToArray()
     End Function

@@ -55,6 +55,10 @@ Public MustInherit Class WelvifenStart
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Welvifen.My.MyProject.Forms.Controleur.Visible Then
+            ' Its watcher of Confs would else write the next test's oldstate.my: stop it, and run
+            ' what it has already posted.
+            Welvifen.My.MyProject.Forms.Controleur.FileSystemWatch.EnableRaisingEvents = False
+            WaitFor(Function() False, 0.3)
             Try
                 Welvifen.My.MyProject.Forms.Video.AxCTDx91.DisConnectSvr()
             Catch
