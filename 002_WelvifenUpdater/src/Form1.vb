@@ -16,17 +16,20 @@ Public Class Form1
 
         verinst.Text = FileVersionInfo.GetVersionInfo(Application.StartupPath & "\Welvifen.exe").FileVersion
         Dim monitor As New WebClient
-        verdispo.Text = monitor.DownloadString("http://support.updates.example/upd/welvifen")
+        Try
+            verdispo.Text = monitor.DownloadString("http://support.updates.example/upd/welvifen")
+        Catch ex As WebException
+        End Try
 
 
         If (verdispo.Text <> "") Then
-            If verdispo.Text > verinst.Text Then
+            If New Version(verdispo.Text) > New Version(verinst.Text) Then
                 Status.Text = "Vous pouvez installer la mise à jour..."
 
-            ElseIf verdispo.Text = verinst.Text Then
+            ElseIf New Version(verdispo.Text) = New Version(verinst.Text) Then
                 Status.Text = "Welvifen est à jour!"
 
-            ElseIf verdispo.Text < verinst.Text Then
+            ElseIf New Version(verdispo.Text) < New Version(verinst.Text) Then
                 Status.Text = "Votre version est supérieure... Veinard!"
             End If
         Else
@@ -79,6 +82,13 @@ Public Class Form1
 
     Private Sub ProgressFinished(ByVal sender As System.Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles DownloadClient.DownloadFileCompleted
 
+        If e.Error IsNot Nothing Then
+            Status.Text = "Problème critique / Pas d'internet..."
+            Quit.Enabled = True
+            install.Enabled = True
+            Etape = 1
+            Exit Sub
+        End If
         If Etape = 1 Then
 
             Status.Text = "Téléchargement Lansato 4 terminé"

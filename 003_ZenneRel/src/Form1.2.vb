@@ -434,9 +434,12 @@ Partial Public Class Form1
 
         If Factor = 7 Then
             Factor = 1
+            RewindTimer.Enabled = False
+            ctd.PlayFile(Factor)
             PlayerPlayPause.Image = My.Resources.pause1
             PlayerPlayPause.Text = ""
             PlayerState.Text = "Lecture"
+            Exit Sub
         Else
 
             ' A disabled timer marks the first click, which starts at speed 1. Each further click
@@ -544,6 +547,11 @@ Partial Public Class Form1
 
     Private Sub LoadPics()
         'Chargement des screenshots....
+        ' The thumbnails replaced are disposed with their images, which keep their files open.
+        For Each Pic As Control In PicturesCol.Controls.Cast(Of Control).ToArray
+            If Pic.BackgroundImage IsNot Nothing Then Pic.BackgroundImage.Dispose()
+            Pic.Dispose()
+        Next
         PicturesCol.Controls.Clear()
         Dim MetH As System.Windows.Forms.Button
         Dim PicArray() As String = Directory.GetFiles(PhotoWatcher.Path)
@@ -592,6 +600,7 @@ Partial Public Class Form1
         PictureView.BackgroundImageLayout = ImageLayout.Stretch
 
         'La PictureBox prend l'apparence du bouton....
+        If PictureView.BackgroundImage IsNot Nothing Then PictureView.BackgroundImage.Dispose()
         PictureView.BackgroundImage = New Bitmap(Toto)
         FileInfo.Text = Path.GetFileName(Toto)
 

@@ -143,22 +143,22 @@ Partial Public Class Form1
                     DistantListAffiche.Items.Add(cam & " - " & Rename(nom))
                 End If
             ElseIf FiltreCamera.SelectedItem = "Camera 1" Then
-                If nom.Contains("S_C1") Then
+                If nom.Contains("_S1") Then
                     VraieListeFichiers.Items.Add(nom & ".csm")
                     DistantListAffiche.Items.Add(Rename(nom))
                 End If
             ElseIf FiltreCamera.SelectedItem = "Camera 2" Then
-                If nom.Contains("S_C2") Then
+                If nom.Contains("_S2") Then
                     VraieListeFichiers.Items.Add(nom & ".csm")
                     DistantListAffiche.Items.Add(Rename(nom))
                 End If
             ElseIf FiltreCamera.SelectedItem = "Camera 3" Then
-                If nom.Contains("S_C3") Then
+                If nom.Contains("_S3") Then
                     VraieListeFichiers.Items.Add(nom & ".csm")
                     DistantListAffiche.Items.Add(Rename(nom))
                 End If
             ElseIf FiltreCamera.SelectedItem = "Camera 4" Then
-                If nom.Contains("S_C4") Then
+                If nom.Contains("_S4") Then
                     VraieListeFichiers.Items.Add(nom & ".csm")
                     DistantListAffiche.Items.Add(Rename(nom))
                 End If

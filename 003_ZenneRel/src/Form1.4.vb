@@ -46,7 +46,7 @@ Partial Public Class Form1
     Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs) Handles Help_Btn.Click
         ' The manual next to the executable is preferred over the online copy.
         If File.Exists(Application.StartupPath & "\manuel.pdf") Then
-            Shell("explorer.exe " & Application.StartupPath & "\manuel.pdf", vbNormalFocus)
+            Shell("explorer.exe " & Chr(34) & Application.StartupPath & "\manuel.pdf" & Chr(34), vbNormalFocus)
         Else
             Shell("explorer.exe http://support.vendor.example/zennerel/manuel.pdf", vbMinimizedFocus)
         End If
@@ -91,14 +91,18 @@ Partial Public Class Form1
         If iPositionDebut > 0 Then
             iPositionSuivanByValsebvalsT = InStr(iPositionDebut, Command(), " ")
             ' InStr and Mid are 1-based and InStr returns 0 when the name is absent. With command
-            ' line "a /p=5" and name "/p=", the match is at 3, so Mid starts at 6 and returns "5".
-            ' Everything after the name up to the end of the line is returned.
+            ' line "a /p=5 /q=6" and name "/p=", the match is at 3, so Mid starts at 6 and returns
+            ' "5", up to the next space, or to the end of the line when there is none.
+            If iPositionSuivanByValsebvalsT > 0 Then Return Mid(Command(), iPositionDebut + Len(sNomParametre), iPositionSuivanByValsebvalsT - iPositionDebut - Len(sNomParametre))
             Return Mid(Command(), iPositionDebut + Len(sNomParametre))
         Else
             Return "" 'Si le paramètre n'est pas trouvé
         End If
 
     End Function
+
+    ' The subkey of each configuration of MultLansatoCombo, at the same index.
+    Dim MultLansatoCles As New List(Of Integer)
 
     Sub LoadMultLansatoCombo()
         'charger le combo avec les noms des configurations trouvées sur l'ordinateur du client
@@ -115,6 +119,7 @@ Partial Public Class Form1
 
             If str <> "" Then
                 MultLansatoCombo.Items.Add(str)
+                MultLansatoCles.Add(b)
             End If
         Next
         'selectionner le dernier loadé : 
@@ -133,12 +138,12 @@ Partial Public Class Form1
         ' SelectedIndex is -1 when nothing is selected.
         If MultLansato_Check.Checked = True And MultLansatoCombo.SelectedIndex > -1 Then
             'charger les infos de la config sélectionnée
-            Ip = LoadConf("Adresse", MultLansatoCombo.SelectedIndex)
+            Ip = LoadConf("Adresse", MultLansatoCles(MultLansatoCombo.SelectedIndex))
             ' Only the characters after the third of VideoPort are kept, behind a leading "8":
             ' "12345" gives "845". VideoPort needs at least three characters, or Substring throws.
-            Port = "8" & LoadConf("VideoPort", MultLansatoCombo.SelectedIndex).ToString.Substring(3)
-            Login = LoadConf("Login", MultLansatoCombo.SelectedIndex)
-            Pass = LoadConf("Pass", MultLansatoCombo.SelectedIndex)
+            Port = "8" & LoadConf("VideoPort", MultLansatoCles(MultLansatoCombo.SelectedIndex)).ToString.Substring(3)
+            Login = LoadConf("Login", MultLansatoCles(MultLansatoCombo.SelectedIndex))
+            Pass = LoadConf("Pass", MultLansatoCles(MultLansatoCombo.SelectedIndex))
 
             'et affichage dans le panel d'info
             InfosAdresse.Text = "Adresse : " & Ip
@@ -198,6 +203,7 @@ Partial Public Class Form1
         Bitmap = Shot.CaptureDeskTopRectangle(New Rectangle(ctd.Location.X + Location.X + 8, ctd.Location.Y + Location.Y + 28 + FileInfo.Height, ctd.Width, ctd.Height), ctd.Width, ctd.Height - FileInfo.Height)
         ' The full path: GDI+ under Mono takes the name as it is, without MONO_IOMAP.
         ImageCapturee.Save(Path.GetFullPath(File), System.Drawing.Imaging.ImageFormat.Jpeg)
+        ImageCapturee.Dispose()
     End Sub
 
     Private Sub Suppics_Click(sender As System.Object, e As System.EventArgs) Handles Suppics.Click

@@ -100,7 +100,7 @@ Partial Public Class Controleur
         If System.IO.File.Exists("C:\Eltavik\Diagnoze\LansatoConfMaker.exe") = True Then
             Shell("C:\Eltavik\Diagnoze\LansatoConfMaker.exe /conf" + Application.StartupPath + "\Confs\" & Identifiant_Combo.SelectedItem & ".in4", AppWinStyle.NormalFocus)
         Else
-            Shell("notepad.exe " + Application.StartupPath + "\Confs\" & Identifiant_Combo.SelectedItem & ".in4", AppWinStyle.NormalFocus)
+            Shell("notepad.exe " + Chr(34) + Application.StartupPath + "\Confs\" & Identifiant_Combo.SelectedItem & ".in4" & Chr(34), AppWinStyle.NormalFocus)
         End If
     End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class Controleur
     Function StringDownloader(ByVal url As String, ByVal pass As String, ByVal tmeout As Integer) As Boolean
         Dim req As HttpWebRequest = WebRequest.Create(New Uri(url))
         req.Timeout = tmeout
-        ' Mono keeps the connection of a response left open, and times out past two of them.
+        ' A response left open keeps its connection: past two for the host, requests time out.
         Dim resp As WebResponse = req.GetResponse
         Dim str As String = (New StreamReader(CType(resp, HttpWebResponse).GetResponseStream, System.Text.Encoding.GetEncoding("utf-8"))).ReadToEnd
         resp.Close()

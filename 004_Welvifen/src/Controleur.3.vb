@@ -48,15 +48,15 @@ Partial Public Class Controleur
             Me.LOCALDISTANT_Btn.BackgroundImage = My.Resources.Resources.distant
         End If
 
+        ' This is the name an empty identifier produces with the path pattern used in LoadMe. It
+        ' is removed before the identifiers are counted and PopulateIdentifiant runs.
+        If System.IO.File.Exists(Application.StartupPath & "\Confs\.in4") Then
+            System.IO.File.Delete(Application.StartupPath & "\Confs\.in4")
+        End If
         If System.IO.Directory.GetFiles(Application.StartupPath & "\Confs", "*.in4").Length = 0 Then
             FIRSTBOOT = True
         Else
             FIRSTBOOT = False
-        End If
-        ' This is the name an empty identifier produces with the path pattern used in LoadMe. It
-        ' is removed before PopulateIdentifiant runs.
-        If System.IO.File.Exists(Application.StartupPath & "\Confs\.in4") Then
-            System.IO.File.Delete(Application.StartupPath & "\Confs\.in4")
         End If
 
         Relais1Mode = "Relais"

@@ -78,7 +78,11 @@ Partial Public Class Controleur
                         ci = CAMINITIATED
                     End If
                 ElseIf Video.HIRESLORESVAL = 2 Then
-                    ci = CAMINITIATED + 4
+                    If CAMINITIATED = 0 Then
+                        ci = 5
+                    Else
+                        ci = CAMINITIATED + 4
+                    End If
                 End If
                 Dim VID As Integer
                 VID = Video.HIRESLORESVAL
@@ -434,9 +438,9 @@ Partial Public Class Controleur
     Private Sub CONNECTDECONNECT_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CONNECTDECONNECT_Btn.Click
         ' Mono gives the right button's release to this button, not to the menu its press opened.
         If TypeOf e Is MouseEventArgs AndAlso CType(e, MouseEventArgs).Button = MouseButtons.Right Then Exit Sub
-        ' Any status above 1 is treated as connected or connecting and disconnects. Status 0 or 1
+        ' Any status above 0 is treated as connected or connecting and disconnects. Status 0
         ' starts a connection.
-        If Video.AxCTDx91.GetCurStatus > 1 Then
+        If Video.AxCTDx91.GetCurStatus > 0 Then
             DeConnect()
             Sequence_Timer.Enabled = False
             If SeqUsed = True Then chen_btn.BackgroundImage = My.Resources.chen_off

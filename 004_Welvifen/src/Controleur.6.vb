@@ -378,10 +378,10 @@ Partial Public Class Controleur
                 Cam820Timer.Enabled = True
             End If
         ElseIf OldStateR("SITE" & Site_Combo.SelectedIndex + 1 & "-STABU" & Stabu_Combo.SelectedIndex + 1, "ServType", "String", Application.StartupPath & "\Confs\" & Identifiant_Combo.Text & ".in4") = "CTSV-MP4-4DD" Then
-            ' For this server type, a camera already set to "FF" is only highlighted again.
-            ' Otherwise the state is reset and the server reconnected. The reconnect is skipped
-            ' while AUTOCONNECTING is set.
-            If CAMPUSHED = "FF" Then
+            ' For this server type, a camera already set to "FF" is only highlighted again while a
+            ' connection is up or under way. Otherwise the state is reset and the server
+            ' reconnected. The reconnect is skipped while AUTOCONNECTING is set.
+            If CAMPUSHED = "FF" And Video.AxCTDx91.GetCurStatus > 0 Then
                 LaterCam1.Enabled = True
                 Cam1Highlight.Image = My.Resources.cam1_selected
                 Cam2Highlight.Image = My.Resources.cam2_not_selected

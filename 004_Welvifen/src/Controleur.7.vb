@@ -39,7 +39,7 @@ Partial Public Class Controleur
             'Sinon si on a une box 04D03D
         ElseIf OldStateR("SITE" & Site_Combo.SelectedIndex + 1 & "-STABU" & Stabu_Combo.SelectedIndex + 1, "ServType", "String", Application.StartupPath + "\Confs\" & Identifiant_Combo.Text & ".in4") = "CTSV-MP4-4DD" Then
             'Et si la camera selectionnée est déjà activée
-            If CAMPUSHED = "02" Then
+            If CAMPUSHED = "02" And Video.AxCTDx91.GetCurStatus() > 0 Then
                 'S'occupe juste des indicateurs
                 LaterCam2.Enabled = True  'Pour eviter la désynchronisation
 
@@ -105,7 +105,7 @@ Partial Public Class Controleur
             'Sinon si on a une box 04D03D
         ElseIf OldStateR("SITE" & Site_Combo.SelectedIndex + 1 & "-STABU" & Stabu_Combo.SelectedIndex + 1, "ServType", "String", Application.StartupPath + "\Confs\" & Identifiant_Combo.Text & ".in4") = "CTSV-MP4-4DD" Then
             'Et si la camera selectionnée est déjà activée
-            If CAMPUSHED = "03" Then
+            If CAMPUSHED = "03" And Video.AxCTDx91.GetCurStatus() > 0 Then
                 'S'occupe juste des indicateurs
                 LaterCam3.Enabled = True  'Pour eviter la désynchronisation
 
@@ -163,7 +163,7 @@ Partial Public Class Controleur
             'Sinon si on a une box 04D03D
         ElseIf OldStateR("SITE" & Site_Combo.SelectedIndex + 1 & "-STABU" & Stabu_Combo.SelectedIndex + 1, "ServType", "String", Application.StartupPath + "\Confs\" & Identifiant_Combo.Text & ".in4") = "CTSV-MP4-4DD" Then
             'Et si la camera selectionnée est déjà activée
-            If CAMPUSHED = "04" Then
+            If CAMPUSHED = "04" And Video.AxCTDx91.GetCurStatus() > 0 Then
                 'S'occupe juste des indicateurs
                 LaterCam4.Enabled = True  'Pour eviter la désynchronisation
 
@@ -270,9 +270,13 @@ Partial Public Class Controleur
 
                 ElseIf Video.HIRESLORESVAL = 2 Then
                     ' Low mode uses the camera number plus 4. Camera 3 gives stream 7, and camera
-                    ' 3 in full mode gives stream 3. If HIRESLORESVAL is neither 1 nor 2, iStream
-                    ' stays 0.
-                    iStream = CAMINITIATED + 4
+                    ' 3 in full mode gives stream 3; no camera chosen yet means camera 1, stream 5.
+                    ' If HIRESLORESVAL is neither 1 nor 2, iStream stays 0.
+                    If CAMINITIATED = Nothing Then
+                        iStream = 5
+                    Else
+                        iStream = CAMINITIATED + 4
+                    End If
 
                 End If
 
@@ -444,9 +448,9 @@ Partial Public Class Controleur
 
     ''' <summary>
     ''' Reads one key of an INI file and returns it as text. The default passed for a missing key is
-    ''' an empty string. For "Integer", "Boolean", "Short" and "Byte" the text goes through CInt,
-    ''' CBool, CShort or CByte, so an empty or non-numeric value throws InvalidCastException instead
-    ''' of returning 0 or False. Any other LpType returns Nothing.
+    ''' an empty string, which "Integer" reads as 0. For "Integer", "Boolean", "Short" and "Byte"
+    ''' the text goes through CInt, CBool, CShort or CByte, so a non-numeric value, or an empty one
+    ''' but for "Integer", throws InvalidCastException. Any other LpType returns Nothing.
     ''' </summary>
     Public Function OldStateR(ByVal Entete As String, ByVal Variable As String, ByVal LpType As String, ByVal File As String) As String
         Dim value As String = ""
@@ -458,6 +462,7 @@ Partial Public Class Controleur
         ElseIf LpType = "Integer" Then
             Dim tmp As String
             tmp = sb.ToString
+            If tmp = "" Then tmp = "0"
             Return (CStr(CInt(tmp)))
         ElseIf LpType = "Boolean" Then
             Dim tmp As String
@@ -515,13 +520,14 @@ Partial Public Class Controleur
         Dim iDebutValeur As Integer
         Dim sValeur As String
 
-        ' InStr matches the name anywhere in the command line. The value is everything after the
-        ' name and the space after it up to the end of the line. For "video a.avi conf
-        ' b.in4", "video" yields "a.avi conf b.in4".
+        ' InStr matches the name anywhere in the command line. The value is the word after the
+        ' name and its space, or the text between quotes when it starts with one. For the line
+        ' video a.avi conf "c:\mes confs\b.in4", video gives a.avi and conf c:\mes confs\b.in4.
         iDebutParametre = InStr(Command, sNomParametre)        ' Cherche le parametre
         If iDebutParametre > 0 Then                            ' Si on l'a trouvé, alors
             iDebutValeur = InStr(iDebutParametre, Command, " ")   ' Cherche le debut de la valeur
             sValeur = Mid(Command, iDebutParametre + Len(sNomParametre) + 1) ' va chercher la valeur
+            If sValeur.StartsWith(Chr(34)) Then sValeur = sValeur.Split(Chr(34))(1) Else sValeur = sValeur.Split(" "c)(0)
         Else                                                   ' Sinon c'est que le parametre n'a pas été trouvé
             sValeur = ""                                       ' Retourner une chaine vide
         End If
@@ -599,12 +605,12 @@ Partial Public Class Controleur
             OldStateW("FORMS", "Identifiant", "AHA")
         End If
 
-        If Stab = 0 Then
-            Stab = 1
+        ' A default missing or past the sites inserted above gives the first site, and no site
+        ' leaves none selected.
+        If Stab = 0 Or Stab > Site_Combo.Items.Count Then
+            Stab = Math.Min(1, Site_Combo.Items.Count)
         End If
 
-        ' Stab must be between 1 and the number of sites inserted above. Otherwise setting
-        ' SelectedIndex throws ArgumentOutOfRangeException, as it does when no site was inserted.
         Site_Combo.SelectedIndex = Stab - 1
     End Sub
 End Class

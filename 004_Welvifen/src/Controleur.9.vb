@@ -323,7 +323,7 @@ Partial Public Class Controleur
     Private Sub AideEnLigne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AideEnLigne.Click
         ' The local manual is used when it exists, and the online copy otherwise.
         If File.Exists(Application.StartupPath & "\manuel.pdf") Then
-            Shell("explorer.exe " & Application.StartupPath & "\manuel.pdf", AppWinStyle.NormalFocus)
+            Shell("explorer.exe " & Chr(34) & Application.StartupPath & "\manuel.pdf" & Chr(34), AppWinStyle.NormalFocus)
         Else
             Shell("explorer.exe http://support.eltavik.com/manuel.pdf", AppWinStyle.MinimizedFocus)
         End If

@@ -153,7 +153,7 @@ Module Module1
     'ReturnAll includes in dwFlags means that
     'the dwSize value returns every available bit of information
     'in our structure.
-    Public Const JOY_RETURNALL As Boolean = (JOY_RETURNX Or JOY_RETURNY Or JOY_RETURNZ Or JOY_RETURNR Or JOY_RETURNU Or JOY_RETURNV Or JOY_RETURNPOV Or JOY_RETURNBUTTONS)
+    Public Const JOY_RETURNALL As Integer = (JOY_RETURNX Or JOY_RETURNY Or JOY_RETURNZ Or JOY_RETURNR Or JOY_RETURNU Or JOY_RETURNV Or JOY_RETURNPOV Or JOY_RETURNBUTTONS)
     '=================================================
     'Constants Used to Calibrate the x&y axis
     'Do Not Change Any Of These!

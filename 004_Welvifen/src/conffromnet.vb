@@ -1,5 +1,8 @@
 Public Class conffromnet
     Public Confs As String
+    ' Read by BackgroundDL, whose thread may not touch the text boxes.
+    Public LoginPass As String
+    Public Echecs As Integer
     Public WithEvents client As New Net.WebClient
     Private Sub Quitter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Quitter.Click
         Controleur.FileSystemWatch.EnableRaisingEvents = True
@@ -19,9 +22,12 @@ Public Class conffromnet
         login.Text = Replace(login.Text, " ", Nothing)
         pass.Text = Replace(pass.Text, " ", Nothing)
 
+        LoginPass = Uri.EscapeDataString(login.Text) & "-" & Uri.EscapeDataString(pass.Text)
+        Echecs = 0
+
         DlProgress.Visible = True
         Try
-            client.DownloadStringAsync(New Uri("http://confs.example/list.php?loginpass=" & login.Text & "-" & pass.Text))
+            client.DownloadStringAsync(New Uri("http://confs.example/list.php?loginpass=" & LoginPass))
         Catch ex As Exception
             ErrorBox()
             DlProgress.Visible = False
@@ -73,14 +79,16 @@ Public Class conffromnet
             If line.Contains(".in4") Then
                 Dim Chemin As String = ConfPath(line)
                 If Chemin IsNot Nothing Then
-                    While IO.File.Exists(Chemin)
-                        IO.File.Delete(Chemin)
-                        Threading.Thread.Sleep(250)
-                    End While
                     Try
-                        client.DownloadFile("http://confs.example/" & login.Text & "-" & pass.Text & "/welvifen/" & line, Chemin)
+                        ' The file in place is replaced only once its new copy has come.
+                        Dim Donnees As Byte() = client.DownloadData("http://confs.example/" & LoginPass & "/welvifen/" & line)
+                        While IO.File.Exists(Chemin)
+                            IO.File.Delete(Chemin)
+                            Threading.Thread.Sleep(250)
+                        End While
+                        IO.File.WriteAllBytes(Chemin, Donnees)
                     Catch ex As Exception
-
+                        Echecs += 1
                     End Try
                 End If
                 Progress += 1
@@ -106,7 +114,7 @@ Public Class conffromnet
     End Sub
     Private Sub BackgroundDL_Done(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundDL.RunWorkerCompleted
         Dim Fichier As Array = Confs.Split(";")
-        If IO.File.Exists(Application.StartupPath & "\Confs\" & Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4) & ".in4") Then
+        If Echecs = 0 And IO.File.Exists(Application.StartupPath & "\Confs\" & Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4) & ".in4") Then
             ' Mono clears the selection for a name not (yet) in the list, where .NET leaves it as it is.
             If Controleur.Identifiant_Combo.Items.Contains(Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4)) Then Controleur.Identifiant_Combo.SelectedItem = Fichier(0).ToString.Remove(Fichier(0).ToString.Length - 4, 4)
             MsgBox("Téléchargement réussi! " & vbCrLf & DlProgress.Maximum - 2 & " identifiant(s) téléchargé(s)...", MsgBoxStyle.Information)

@@ -39,12 +39,27 @@ Public Class Form1Tests
         Assert.Equal("Welvifen est à jour!", Start("1.0.0.0").Status.Text)
         Updater.Dispose()
         Assert.Equal("Votre version est supérieure... Veinard!", Start("0.9.0.0").Status.Text)
+        Updater.Dispose()
+        ' Versions compare by their numbers: 10.0.0.0 is newer than 2.9.3 (xunit.console.exe's).
+        File.Copy(Path.Combine(Here, "xunit.console.exe"), Path.Combine(Here, "Welvifen.exe"), True)
+        Assert.Equal("Vous pouvez installer la mise à jour...", Start("10.0.0.0").Status.Text)
     End Sub
 
     <Fact>
     Public Sub U1_NoAnswerDisablesInstaller()
         Dim f = Start("")
         Assert.Equal("Problème critique / Pas d'internet...", f.Status.Text)
+        Assert.False(f.install.Enabled)
+        f.Dispose()
+        ' No server at all.
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+        Try
+            f = Start("2.0.0.0")
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.Equal({"", "Problème critique / Pas d'internet..."}, {f.verdispo.Text, f.Status.Text})
         Assert.False(f.install.Enabled)
     End Sub
 
@@ -77,6 +92,21 @@ Public Class Form1Tests
         ' it, so the update stops there under Mono (README).
         WaitFor(Function() False, 1)
         Assert.Equal("Téléchargement ActiveX terminé", f.Status.Text)
+    End Sub
+
+    <Fact>
+    Public Sub U2_AFailedDownloadStopsTheUpdateAndGivesQuitterBack()
+        Dim zip = Path.Combine(Served, "update.zip")
+        File.Move(zip, zip & ".away")
+        Try
+            Dim f = Start("2.0.0.0")
+            f.install.PerformClick()
+            Assert.True(WaitFor(Function() f.Quit.Enabled, 10))
+            Assert.Equal({"1", "Problème critique / Pas d'internet..."}, {CStr(f.Etape), f.Status.Text})
+            Assert.True(f.install.Enabled)
+        Finally
+            File.Move(zip & ".away", zip)
+        End Try
     End Sub
 
     <Fact>

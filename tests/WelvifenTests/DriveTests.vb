@@ -313,6 +313,20 @@ Public Class DriveTests
         Assert.Equal("03", c.CAMPUSHED)
         Raise(Vid.HiResLoRes, "Click")
         Assert.True(Expect("LOGIN admin secret 7"))
+        ' Disconnected without turning the cameras off, the same camera connects again.
+        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetCurStatus = 7, 3))
+        c.deconnecttoolstrip.PerformClick()
+        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetCurStatus = 0, 2))
+        Since(True)
+        Raise(c.CAM3_Btn, "Click")
+        Assert.True(Expect("LOGIN admin secret 7"))
+        ' A disconnect clears the camera: LoRes then gives camera 1's low stream.
+        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetCurStatus = 7, 3))
+        Raise(c.CONNECTDECONNECT_Btn, "Click")
+        Assert.True(WaitFor(Function() Vid.AxCTDx91.GetCurStatus = 0, 2))
+        Since(True)
+        Raise(c.CONNECTDECONNECT_Btn, "Click")
+        Assert.True(Expect("LOGIN admin secret 5"))
     End Sub
 
     <Fact>
@@ -586,11 +600,15 @@ Public Class DriveTests
     <Fact>
     Public Sub W17_TheVideoSwitchPlaysARecordingAtStart()
         Identifier()
-        Dim recording = Path.Combine(Here, "Enregistrements", "switch.eac")
+        Dim recording = Path.Combine(Here, "Enregistrements", "le portail.eac")
         Directory.CreateDirectory(Path.GetDirectoryName(recording))
         File.WriteAllLines(recording, Enumerable.Range(1, 80).Select(Function(i) "Portail, image " & i))
-        Dim p = Child("video " & recording)
+        ' With the conf switch after it, which adds its identifier.
+        Dim added = Path.Combine(Path.GetTempPath(), "atelier.in4")
+        File.Copy(Conf, added, True)
+        Dim p = Child("video """ & recording & """ conf " & added)
         Try
+            Assert.True(WaitFor(Function() File.Exists(Path.Combine(Here, "Confs", "atelier.in4")), 20))
             Dim w = Window("Video")
             WaitFor(Function() False, 1)
             Dim playing = Brightness(w)

@@ -16,11 +16,22 @@ Public Class IdentifierTests
     Public Sub W2_SitesAndStabusFollowTheChosenIdentifier()
         Identifier()
         Another("bureau", "Bureau")
+        ' Without default site and stabu, with a default site past the sites, without sites.
+        Dim demo = File.ReadAllText(Conf)
+        File.WriteAllText(Path.Combine(Here, "Confs", "nu.in4"), demo.Replace("BoxDefaultSite=1", "").Replace("BoxDefaultStabu=1", ""))
+        File.WriteAllText(Path.Combine(Here, "Confs", "loin.in4"), demo.Replace("BoxDefaultSite=1", "BoxDefaultSite=3"))
+        File.WriteAllText(Path.Combine(Here, "Confs", "vide.in4"), demo.Replace("SitesActifs=1", "SitesActifs=0"))
         Dim c = Start()
-        Assert.Equal({"bureau", "demo"}, c.Identifiant_Combo.Items.Cast(Of String).OrderBy(Function(n) n))
+        Assert.Equal({"bureau", "demo", "loin", "nu", "vide"}, c.Identifiant_Combo.Items.Cast(Of String).OrderBy(Function(n) n))
         c.Identifiant_Combo.SelectedItem = "bureau"
         Assert.Equal("Bureau", c.Site_Combo.Text)
         Assert.Equal("Portail", c.Stabu_Combo.Text)
+        For Each name In {"nu", "loin"}
+            c.Identifiant_Combo.SelectedItem = name
+            Assert.Equal({"Maison", "Portail"}, {c.Site_Combo.Text, c.Stabu_Combo.Text})
+        Next
+        c.Identifiant_Combo.SelectedItem = "vide"
+        Assert.Equal(0, c.Site_Combo.Items.Count)
     End Sub
 
     <Fact>
@@ -134,7 +145,8 @@ Public Class IdentifierTests
     Public Sub W3_UpdateThisIdentifierWithItsLoginInstallAndPass()
         Identifier()
         Account("demo-secret")
-        File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable("STUB_CONFS"), "demo-secret", "demo.in4"), File.ReadAllText(Conf) & "Marque=serveur" & vbCrLf)
+        Dim demo = File.ReadAllText(Conf)
+        File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable("STUB_CONFS"), "demo-secret", "demo.in4"), demo & "Marque=serveur" & vbCrLf)
         Dim c = Start()
         Dim said = Answering(Sub()
                                  c.MettreÀJourLidentifiantToolStripMenuItem.PerformClick()
@@ -143,6 +155,18 @@ Public Class IdentifierTests
         Assert.Contains("1 identifiant(s) téléchargé(s)", said)
         Assert.Contains("Marque=serveur", File.ReadAllText(Conf))
         Assert.Equal("demo", c.Identifiant_Combo.Text)
+        ' The account's demo.in4 can't be had (bureau.in4 can): an error, and demo.in4 is kept.
+        Dim served = Path.Combine(Environment.GetEnvironmentVariable("STUB_CONFS"), "demo-secret")
+        File.Delete(Path.Combine(served, "demo.in4"))
+        Directory.CreateDirectory(Path.Combine(served, "demo.in4"))
+        File.WriteAllText(Path.Combine(served, "bureau.in4"), demo)
+        said = Answering(Sub()
+                             c.MettreÀJourLidentifiantToolStripMenuItem.PerformClick()
+                             WaitFor(Function() Not Welvifen.My.MyProject.Forms.conffromnet.Visible, 10)
+                         End Sub)
+        Assert.Contains("Une erreur s'est produite", said)
+        Assert.DoesNotContain("réussi", said)
+        Assert.Contains("Marque=serveur", File.ReadAllText(Conf))
     End Sub
 
     <Fact>

@@ -47,6 +47,13 @@ Public Class JobTests
         f.ZenneRel_Btn.PerformClick()
         Assert.Equal({Recs, Pics}, {f.RecWatcher.Path, f.PhotoWatcher.Path})
         Assert.False(f.MultLansato_Check.Checked Or f.InfoPanel.Visible Or f.OngletRight.TabPages.Contains(f.TabPage1))
+        ' The only MultLansato configuration is subkey 1.
+        f.Dispose()
+        Registry.CurrentUser.DeleteSubKeyTree("Software\BeldaDor\Multinnova\0")
+        MultLansato(1)
+        f = Start()
+        f.MultLansato_Btn.PerformClick()
+        Assert.Equal({"Identifiant : Entrepôt", "Adresse : stabu.example", "Port : 80"}, {f.InfosIdentifiant.Text, f.InfosAdresse.Text, f.InfosPort.Text})
     End Sub
 
     <Fact>
@@ -113,6 +120,13 @@ Public Class JobTests
         f.PlayerPhoto.PerformClick()
         ' The number after the highest in the folder.
         Assert.True(File.Exists(Path.Combine(Pics, B & "_4.jpg")))
+        ' Rewind up to x7, then once more: normal play.
+        For i = 1 To 7
+            f.PlayerRew.PerformClick()
+        Next
+        Assert.Equal("Lecture", f.PlayerState.Text)
+        Dim at As Integer = f.ctd.GetPlayPos()
+        Assert.True(WaitFor(Function() f.ctd.GetPlayPos() > at + 2, 2))
         f.PlayerStop.PerformClick()
         Assert.Equal({"Stoppé", "0"}, {f.PlayerState.Text, CStr(f.ctd.GetPlayPos())})
     End Sub
@@ -136,9 +150,12 @@ Public Class JobTests
         Raise(f.PicHaut, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         f.PicCentre.PerformClick()
         Assert.Equal({"1", "0", "0"}, {CStr(f.PictureZoom.Value), CStr(f.PictureView.Left), CStr(f.PictureView.Top)})
+        Dim x0 As Button = f.PicturesCol.Controls.Cast(Of Button).First(Function(t) t.Text = "x_0.jpg")
         f.Suppics.PerformClick()
         Assert.False(File.Exists(Path.Combine(Pics, "x_1.jpg")))
         Assert.Equal({"x_0.jpg"}, f.PicturesCol.Controls.Cast(Of Button).Select(Function(t) t.Text))
+        ' The thumbnails replaced are let go.
+        Assert.True(x0.IsDisposed)
     End Sub
 
     <Fact>

@@ -75,6 +75,12 @@ Public Class RemoteTests
         f.ReadAndAdd(Page({Manual1, Prog2, Video3, Sensor4}))
         Assert.Equal({"14h30m25s"}, Items(f.DistantListAffiche))
         Assert.Equal({Manual1 & ".csm"}, Items(f.VraieListeFichiers))
+        f.FiltreType.SelectedItem = "Sur détecteurs externes"
+        f.FiltreCamera.SelectedItem = "Camera 4"
+        f.DistantListAffiche.Items.Clear()
+        f.VraieListeFichiers.Items.Clear()
+        f.ReadAndAdd(Page({Manual1, Prog2, Video3, Sensor4}))
+        Assert.Equal({Sensor4 & ".csm"}, Items(f.VraieListeFichiers))
     End Sub
 
     <Fact>

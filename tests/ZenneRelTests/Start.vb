@@ -61,8 +61,8 @@ Public MustInherit Class ZenneRelStart
     End Sub
 
     ''' <summary>One MultLansato configuration, Entrepôt, at stabu.example (web port 80).</summary>
-    Protected Sub MultLansato()
-        Dim key As String = "HKEY_CURRENT_USER\Software\BeldaDor\Multinnova\0"
+    Protected Sub MultLansato(Optional ByVal subkey As Integer = 0)
+        Dim key As String = "HKEY_CURRENT_USER\Software\BeldaDor\Multinnova\" & subkey
         Registry.SetValue(key, "NomInstall", "Entrepôt")
         Registry.SetValue(key, "Adresse", "stabu.example")
         Registry.SetValue(key, "VideoPort", "5010")
