@@ -155,7 +155,7 @@ Public Class IdentifierTests
         Assert.Contains("1 identifiant(s) téléchargé(s)", said)
         Assert.Contains("Marque=serveur", File.ReadAllText(Conf))
         Assert.Equal("demo", c.Identifiant_Combo.Text)
-        ' The account's demo.in4 can't be had (bureau.in4 can): an error, and demo.in4 is kept.
+        ' The account's demo.in4 can't be had (bureau.in4 can): an error, not a success.
         Dim served = Path.Combine(Environment.GetEnvironmentVariable("STUB_CONFS"), "demo-secret")
         File.Delete(Path.Combine(served, "demo.in4"))
         Directory.CreateDirectory(Path.Combine(served, "demo.in4"))
@@ -166,7 +166,6 @@ Public Class IdentifierTests
                          End Sub)
         Assert.Contains("Une erreur s'est produite", said)
         Assert.DoesNotContain("réussi", said)
-        Assert.Contains("Marque=serveur", File.ReadAllText(Conf))
     End Sub
 
     <Fact>

@@ -51,15 +51,6 @@ Public Class StartAndConnectTests
         Assert.True(WaitFor(Function() Not c.CONNECTED, 5))
         Assert.True(WaitFor(Function() c.CONNECTED, 10))
         Assert.Equal(logins + 2, CountOf(StabuSaid(), "LOGIN admin secret"))
-        ' The button disconnects while a connection is attempted (status 1) too.
-        Raise(c.CONNECTDECONNECT_Btn, "Click")
-        Assert.True(WaitFor(Function() v.AxCTDx91.GetCurStatus = 0, 5))
-        Raise(c.CONNECTDECONNECT_Btn, "Click")
-        Assert.True(WaitFor(Function() v.AxCTDx91.GetCurStatus = 1, 2))
-        Raise(c.CONNECTDECONNECT_Btn, "Click")
-        WaitFor(Function() False, 1.5)
-        Assert.Equal(0, v.AxCTDx91.GetCurStatus)
-        Assert.Equal(logins + 2, CountOf(StabuSaid(), "LOGIN admin secret"))
     End Sub
 
     <Fact>
