@@ -1,7 +1,7 @@
 // Stand-in for System.Windows.Forms.AxHost, written for this project. Mono has no ActiveX: its
-// AxHost cannot create the CTDx9 control. Outside Windows the AxInterop.CTDX9Lib project compiles
+// AxHost cannot create the CTDx9 control. Outside Windows the AxCTDX9Lib project compiles
 // this plain Control in its place (C# binds to it, warning CS0436). It holds only what
-// AxInterop.CTDX9Lib.cs and the forms use, and hosts the stand-in control of CTDx9StandIn.cs.
+// AxCTDx9.cs and the forms use, and hosts the stand-in control of CTDx9StandIn.cs.
 using System.ComponentModel;
 
 namespace System.Windows.Forms
