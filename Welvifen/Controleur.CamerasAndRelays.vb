@@ -81,7 +81,7 @@ Partial Public Class Controleur
     End Sub
 
 
-    Private Sub picturebox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R1_Btn.Click
+    Private Sub R1_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R1_Btn.Click
         RELAIS_1()
     End Sub
 

@@ -415,11 +415,11 @@ Partial Public Class Controleur
         CloseWelvifen()
     End Sub
 
-    Private Sub BtnUp_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EXIT_Btn.MouseDown
+    Private Sub EXIT_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EXIT_Btn.MouseDown
         EXIT_Btn.BackgroundImage = My.Resources.fermer_push
     End Sub
 
-    Private Sub BtnUp_keyunpress(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EXIT_Btn.MouseUp
+    Private Sub EXIT_keyunpress(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EXIT_Btn.MouseUp
         EXIT_Btn.BackgroundImage = My.Resources.fermer
     End Sub
 

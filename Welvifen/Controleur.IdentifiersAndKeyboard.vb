@@ -40,7 +40,7 @@ Partial Public Class Controleur
         CheckServ()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deconnecttoolstrip.Click
+    Private Sub deconnecttoolstrip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deconnecttoolstrip.Click
         Video.Playerstop()
         ' Cam0 is skipped on the first call. DECOWANTED only becomes True after it, so every later
         ' call runs it.

@@ -274,7 +274,7 @@ Partial Public Class Controleur
         End If
     End Sub
 
-    Private Sub Identifiant_Combo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Identifiant_Combo.MouseDown
+    Private Sub Identifiant_Combo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Identifiant_Combo.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Search.Text = ""
             Look()
@@ -312,7 +312,7 @@ Partial Public Class Controleur
         Next
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pem.Click
+    Private Sub Pem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pem.Click
         Shell("explorer.exe http://support.eltavik.com/pem.exe", AppWinStyle.MinimizedFocus)
     End Sub
 
@@ -403,7 +403,7 @@ Partial Public Class Controleur
         End If
     End Sub
 
-    Private Sub SmBgBtnMU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SmBgBtn.MouseUp
+    Private Sub SmBgBtn_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SmBgBtn.MouseUp
         If SmBgState = True Then
             SmBgBtn.Image = My.Resources.smBtn
         Else
@@ -411,7 +411,7 @@ Partial Public Class Controleur
         End If
     End Sub
 
-    Private Sub SmBgBtnMD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SmBgBtn.MouseDown
+    Private Sub SmBgBtn_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SmBgBtn.MouseDown
         If SmBgState = True Then
             SmBgBtn.Image = My.Resources.smBtn_push
         Else

@@ -225,7 +225,7 @@ Partial Public Class Controleur
         conffromnet.Telech_Click()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         RebootServ.ShowDialog()
     End Sub
 

@@ -2,14 +2,14 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub BatimentCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles BatimentCombo.SelectionChangeCommitted
-        ComboBox2_SelectedIndexChanged()
+        ShowStabuInfos()
     End Sub
 
     ''' <summary>
     ''' Fires only on a user pick, so refilling the lists from code does not restart this refresh.
     ''' </summary>
     Private Sub SiteCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles SiteCombo.SelectionChangeCommitted
-        BatimentCombo_SelectedIndexChanged()
+        FillBatimentCombo()
     End Sub
 
     ''' <summary>

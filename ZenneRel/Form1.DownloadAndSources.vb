@@ -184,8 +184,8 @@ Partial Public Class Form1
     End Function
 #End Region
 
-#Region "CheckBox1_CheckedChanged"
-    Private Sub CheckBox1_CheckedChanged() Handles DistantTous.CheckedChanged
+#Region "DistantTous_CheckedChanged"
+    Private Sub DistantTous_CheckedChanged() Handles DistantTous.CheckedChanged
         If DistantTous.Checked = True Then
             For ii As Integer = 0 To DistantListAffiche.Items.Count - 1
                 DistantListAffiche.SetSelected(ii, True)
@@ -409,7 +409,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "LocalSearch texchanged"
-    Private Sub LocalSearch_TextChanged() Handles LocalSearch.Click
+    Private Sub LocalSearch_Click() Handles LocalSearch.Click
         ' Clears the placeholder on first edit. Setting Text raises TextChanged again with "",
         ' which does not match, so there is no loop.
         If LocalSearch.Text = "Recherche..." Then
@@ -492,14 +492,14 @@ Partial Public Class Form1
     ''' <summary>
     ''' Moves focus to the zoom control so that later wheel turns change the zoom.
     ''' </summary>
-    Private Sub PictureView_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureView.MouseWheel
+    Private Sub PictureView_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureView.MouseWheel
         PictureZoom.Select()
         PictureZoom.Focus()
     End Sub
 #End Region
 
 #Region "ZenneRel Button_Check sub"
-    Private Sub ZenneRel_Check_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZenneRel_Btn.Click
+    Private Sub ZenneRel_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZenneRel_Btn.Click
         Zennerel_check.Checked = True
     End Sub
 #End Region
@@ -595,7 +595,7 @@ Partial Public Class Form1
                 OngletRight.TabPages.Add(TabPage1)
             End If
 
-            ComboBox2_SelectedIndexChanged()
+            ShowStabuInfos()
             Setcomboz()
             Calendrier_DateChanged()
             LoadEnregistrements()

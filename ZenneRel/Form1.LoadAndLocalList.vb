@@ -145,7 +145,7 @@ Partial Public Class Form1
                 SiteCombo.Items.Add(Readconf("SITE" & Site, "NomSite", "String", Conf))
             Next
             SiteCombo.SelectedIndex = OldStateR("Site", "Integer")
-            BatimentCombo_SelectedIndexChanged()
+            FillBatimentCombo()
             BatimentCombo.SelectedIndex = OldStateR("Stabu", "Integer")
         End If
     End Sub

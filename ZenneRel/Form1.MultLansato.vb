@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region "Multinnova"
 
 #Region "Interface"
-    Private Sub Multinova_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultLansato_Check.CheckedChanged
+    Private Sub MultLansato_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultLansato_Check.CheckedChanged
 
         If MultLansato_Check.Checked = True Then
             InfoPanel.Visible = True
@@ -43,7 +43,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Start Multinnova"
-    Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs) Handles Help_Btn.Click
+    Private Sub Help_Btn_Click(sender As System.Object, e As System.EventArgs) Handles Help_Btn.Click
         ' The manual next to the executable is preferred over the online copy.
         If File.Exists(Application.StartupPath & "\manuel.pdf") Then
             Shell("explorer.exe " & Chr(34) & Application.StartupPath & "\manuel.pdf" & Chr(34), vbNormalFocus)
@@ -158,7 +158,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "MscribeNG"
-    Private Sub ComboBox2_SelectedIndexChanged()
+    Private Sub ShowStabuInfos()
         ' The section name is built as "SITE" & (Site + 1) & "-STABU" & (Stabu + 1); + binds
         ' tighter than &, so Site 0 and Stabu 2 give "SITE1-STABU3". Only the fourth character of
         ' Port is kept: "12345" gives "84".
@@ -175,7 +175,7 @@ Partial Public Class Form1
         InfosIdentifiant.Text = "Identifiant : " & Dossier
     End Sub
 
-    Private Sub BatimentCombo_SelectedIndexChanged()
+    Private Sub FillBatimentCombo()
         BatimentCombo.Items.Clear()
         ' Each test re-reads StabusActives. A count of 3 fills slots 0 to 2. Every Insert index
         ' depends on the earlier ones having been made.

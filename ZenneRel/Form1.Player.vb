@@ -198,7 +198,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Liste locale"
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalSupp.Click
+    Private Sub LocalSupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalSupp.Click
         If MsgBox("Voulez vous supprimer " & LocalFileList.SelectedItems.Count & " élément(s) sélectionné(s)?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             For Each Fichier As String In LocalFileList.SelectedItems
                 ' The file shown in FileInfo is skipped rather than deleted.
@@ -473,7 +473,7 @@ Partial Public Class Form1
 
 #Region "Affichage"
 
-    Private Sub LocalSelectCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalSelectCheckBox.Click
+    Private Sub LocalSelectCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalSelectCheckBox.Click
 
         If LocalSelectCheckBox.Checked = True Then
 
@@ -755,7 +755,7 @@ Partial Public Class Form1
         If DistantListAffiche.Items.Count = 0 Then
             DistantListAffiche.Items.Add("Aucun enregistrement!")
         End If
-        CheckBox1_CheckedChanged()
+        DistantTous_CheckedChanged()
     End Sub
 
 #End Region
