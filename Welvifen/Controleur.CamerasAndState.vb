@@ -366,12 +366,12 @@ Partial Public Class Controleur
     'Permet de faire bouger le form
     Private Sub Contour_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, Progress.MouseDown, Logo.MouseDown, assembli.MouseDown, FondMovable.MouseDown
 
-        ' ReleaseCapture plus WM_NCLBUTTONDOWN with hit-test 2 (HTCAPTION) makes Windows treat the
+        ' ReleaseCapture plus WM_NCLBUTTONDOWN with hit-test HTCAPTION makes Windows treat the
         ' press as a title-bar drag, which moves the borderless window. This only happens with the
         ' left button while Video.Maximize is enabled.
         If Video.Maximize.Enabled = True AndAlso e.Button = MouseButtons.Left Then
             ReleaseCapture()
-            SendMessage(Me.Handle.ToInt32(), WM_NCLBUTTONDOWN, 2, 0)
+            SendMessage(Me.Handle.ToInt32(), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
 
         Video.Focus()
@@ -465,19 +465,13 @@ Partial Public Class Controleur
             If tmp = "" Then tmp = "0"
             Return (CStr(CInt(tmp)))
         ElseIf LpType = "Boolean" Then
-            Dim tmp As String
-            tmp = sb.ToString
-            Return (CStr(CBool(tmp)))
+            Return (CStr(CBool(sb.ToString)))
         ElseIf LpType = "Short" Then
-            Dim tmp As String
-            tmp = sb.ToString
             ' CShort throws OverflowException outside -32768..32767, so a stored port of 40000
             ' fails here rather than being truncated.
-            Return (CStr(CShort(tmp)))
+            Return (CStr(CShort(sb.ToString)))
         ElseIf LpType = "Byte" Then
-            Dim tmp As String
-            tmp = sb.ToString
-            Return (CStr(CByte(tmp)))
+            Return (CStr(CByte(sb.ToString)))
         End If
     End Function
 

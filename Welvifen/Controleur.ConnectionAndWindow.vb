@@ -402,7 +402,7 @@ Partial Public Class Controleur
 
         ' 0 means joystick 0 answered. A failed read leaves JoyTimer as it was, and And evaluates
         ' both operands.
-        If joyGetPosEx(0, myJoy) = 0 And config.ManetteActive.Checked = True Then JoyTimer.Enabled = MA
+        If joyGetPosEx(JOYSTICKID1, myJoy) = 0 And config.ManetteActive.Checked = True Then JoyTimer.Enabled = MA
 
         If Disp = True Then StabGlow.BackgroundImage = My.Resources.stabgreen Else StabGlow.BackgroundImage = My.Resources.stabred
     End Sub

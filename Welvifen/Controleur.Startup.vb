@@ -83,9 +83,9 @@ Partial Public Class Controleur
         Dim result As Integer
         ' The results are overwritten and never examined, so a missing joystick does not stop
         ' startup. joyGetPosEx fills myJoy with the state of joystick 0.
-        result = joySetCapture(hWnd, 0, 1, 0)
-        result = joyReleaseCapture(0)
-        result = joyGetPosEx(0, myJoy)
+        result = joySetCapture(hWnd, JOYSTICKID1, 1, 0)
+        result = joyReleaseCapture(JOYSTICKID1)
+        result = joyGetPosEx(JOYSTICKID1, myJoy)
 
         CA = OldStateR("FORMS", "Clavier", "Boolean", Application.StartupPath & "\oldstate.my")
         MA = OldStateR("FORMS", "Manette", "Boolean", Application.StartupPath & "\oldstate.my")

@@ -167,7 +167,7 @@ Partial Public Class Controleur
         req.Timeout = tmeout
         ' A response left open keeps its connection: past two for the host, requests time out.
         Dim resp As WebResponse = req.GetResponse
-        Dim str As String = (New StreamReader(CType(resp, HttpWebResponse).GetResponseStream, System.Text.Encoding.GetEncoding("utf-8"))).ReadToEnd
+        Dim str As String = (New StreamReader(resp.GetResponseStream, System.Text.Encoding.GetEncoding("utf-8"))).ReadToEnd
         resp.Close()
         StringDownloader = str.Contains(pass)
     End Function

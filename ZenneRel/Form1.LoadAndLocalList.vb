@@ -39,8 +39,7 @@ Partial Public Class Form1
         If LpType = "String" Then
             Readconf = TmpBld1.ToString
         ElseIf LpType = "Integer" Then
-            Dim Tempo As String = TmpBld1.ToString
-            Readconf = CInt(Tempo)
+            Readconf = CInt(TmpBld1.ToString)
         Else
 
         End If

@@ -343,17 +343,13 @@ Partial Public Class Form1
         If LpType = "String" Then
             ConfR = TmpBld1.ToString
         ElseIf LpType = "Integer" Then
-            Dim Tempo As String = TmpBld1.ToString
-            ConfR = CInt(Tempo)
+            ConfR = CInt(TmpBld1.ToString)
         ElseIf LpType = "Boolean" Then
-            Dim Tempos As String = TmpBld1.ToString
-            ConfR = CBool(Tempos)
+            ConfR = CBool(TmpBld1.ToString)
         ElseIf LpType = "Short" Then
-            Dim Tempof As String = TmpBld1.ToString
-            ConfR = CShort(Tempof)
+            ConfR = CShort(TmpBld1.ToString)
         ElseIf LpType = "Byte" Then
-            Dim Tempos As String = TmpBld1.ToString
-            ConfR = CByte(Tempos)
+            ConfR = CByte(TmpBld1.ToString)
         Else
 
         End If
@@ -369,17 +365,13 @@ Partial Public Class Form1
         If LpType = "String" Then
             OldStateR = TmpBld1.ToString
         ElseIf LpType = "Integer" Then
-            Dim Tempo As String = TmpBld1.ToString
-            OldStateR = CInt(Tempo)
+            OldStateR = CInt(TmpBld1.ToString)
         ElseIf LpType = "Boolean" Then
-            Dim Tempos As String = TmpBld1.ToString
-            OldStateR = CBool(Tempos)
+            OldStateR = CBool(TmpBld1.ToString)
         ElseIf LpType = "Short" Then
-            Dim Tempof As String = TmpBld1.ToString
-            OldStateR = CShort(Tempof)
+            OldStateR = CShort(TmpBld1.ToString)
         ElseIf LpType = "Byte" Then
-            Dim Tempos As String = TmpBld1.ToString
-            OldStateR = CByte(Tempos)
+            OldStateR = CByte(TmpBld1.ToString)
         Else
 
         End If
