@@ -61,8 +61,8 @@ Public Class conffromnet
             Exit Sub
         End If
         Confs = e.Result
-        Dim nbr_cameras As Array = Confs.Split(";")
-        DlProgress.Maximum = nbr_cameras.Length + 1
+        Dim Fichiers As Array = Confs.Split(";")
+        DlProgress.Maximum = Fichiers.Length + 1
         DlProgress.Value = 1
 
         If Confs = "" Then
@@ -140,7 +140,7 @@ Public Class conffromnet
             Me.Close()
         End If
     End Sub
-    Sub cloz() Handles Me.FormClosing
+    Sub conffromnet_FormClosing() Handles Me.FormClosing
         Me.Quitter.Visible = True
     End Sub
 End Class

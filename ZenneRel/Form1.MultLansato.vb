@@ -83,17 +83,17 @@ Partial Public Class Form1
     Function sRecupererParamLigneCommande(ByVal sNomParametre As String) As String
 
         Dim iPositionDebut As Integer
-        Dim iPositionSuivanByValsebvalsT As Integer
+        Dim iPositionSuivante As Integer
 
         'Chercher le paramètre
         iPositionDebut = InStr(Command(), sNomParametre)
 
         If iPositionDebut > 0 Then
-            iPositionSuivanByValsebvalsT = InStr(iPositionDebut, Command(), " ")
+            iPositionSuivante = InStr(iPositionDebut, Command(), " ")
             ' InStr and Mid are 1-based and InStr returns 0 when the name is absent. With command
             ' line "a /p=5 /q=6" and name "/p=", the match is at 3, so Mid starts at 6 and returns
             ' "5", up to the next space, or to the end of the line when there is none.
-            If iPositionSuivanByValsebvalsT > 0 Then Return Mid(Command(), iPositionDebut + Len(sNomParametre), iPositionSuivanByValsebvalsT - iPositionDebut - Len(sNomParametre))
+            If iPositionSuivante > 0 Then Return Mid(Command(), iPositionDebut + Len(sNomParametre), iPositionSuivante - iPositionDebut - Len(sNomParametre))
             Return Mid(Command(), iPositionDebut + Len(sNomParametre))
         Else
             Return "" 'Si le paramètre n'est pas trouvé

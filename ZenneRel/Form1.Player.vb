@@ -545,27 +545,27 @@ Partial Public Class Form1
             Pic.Dispose()
         Next
         PicturesCol.Controls.Clear()
-        Dim MetH As System.Windows.Forms.Button
+        Dim Vignette As System.Windows.Forms.Button
         Dim PicArray() As String = Directory.GetFiles(PhotoWatcher.Path)
         For Each Item As String In PicArray
             ' Each file needs a dot in its name, or Substring(-1) throws.
             If Item.Substring(Item.LastIndexOf(".")) = ".bmp" Or Item.Substring(Item.LastIndexOf(".")) = ".jpg" Then
 
-                MetH = New Button
-                MetH.BackgroundImage = New Bitmap(Item)
-                MetH.BackgroundImageLayout = ImageLayout.Stretch
+                Vignette = New Button
+                Vignette.BackgroundImage = New Bitmap(Item)
+                Vignette.BackgroundImageLayout = ImageLayout.Stretch
 
                 ' Name holds the full path, which Picload uses to reopen the image and to set
                 ' pictodel.
-                MetH.Name = Item
-                MetH.Text = Path.GetFileName(Item)
-                MetH.TextAlign = ContentAlignment.BottomLeft
-                MetH.ForeColor = Color.White
-                MetH.Size = New System.Drawing.Size(100, 82)
+                Vignette.Name = Item
+                Vignette.Text = Path.GetFileName(Item)
+                Vignette.TextAlign = ContentAlignment.BottomLeft
+                Vignette.ForeColor = Color.White
+                Vignette.Size = New System.Drawing.Size(100, 82)
 
-                PicturesCol.Controls.Add(MetH)
+                PicturesCol.Controls.Add(Vignette)
 
-                AddHandler MetH.Click, AddressOf Picload
+                AddHandler Vignette.Click, AddressOf Picload
 
             End If
         Next
@@ -576,8 +576,8 @@ Partial Public Class Form1
 
     Private Sub Picload(ByVal sender As Object, ByVal e As System.EventArgs)
         sender.Enabled = True
-        Dim Toto As String = sender.Name.ToString
-        pictodel = Toto
+        Dim FichierPhoto As String = sender.Name.ToString
+        pictodel = FichierPhoto
 
 
         PictureView.Visible = True
@@ -593,8 +593,8 @@ Partial Public Class Form1
 
         'La PictureBox prend l'apparence du bouton....
         If PictureView.BackgroundImage IsNot Nothing Then PictureView.BackgroundImage.Dispose()
-        PictureView.BackgroundImage = New Bitmap(Toto)
-        FileInfo.Text = Path.GetFileName(Toto)
+        PictureView.BackgroundImage = New Bitmap(FichierPhoto)
+        FileInfo.Text = Path.GetFileName(FichierPhoto)
 
     End Sub
     Public Sub OngletRight_Changed() Handles OngletRight.SelectedIndexChanged
@@ -652,14 +652,14 @@ Partial Public Class Form1
                 End If
 
 
-                Dim Url8 As String
+                Dim UrlListe As String
 
                 ' Only camera 1 and the first result page are requested. Parameter names are sent
                 ' exactly as written.
-                Url8 = "http://" & Ip & ":" & Port & "/cgi-bin/admin_search_view.cgi?key_yesr=" & Calendrier.SelectionStart.Year & "&key_mon=" & MoisFormate & "&key_day=" & JourFormate & "&key_option=ALL&key_cam_num=1&page=0"
+                UrlListe = "http://" & Ip & ":" & Port & "/cgi-bin/admin_search_view.cgi?key_yesr=" & Calendrier.SelectionStart.Year & "&key_mon=" & MoisFormate & "&key_day=" & JourFormate & "&key_option=ALL&key_cam_num=1&page=0"
                 Try
-                    ListDl.Navigate(New Uri(Url8))
-                    If ListDl.Url = New Uri(Url8) Then
+                    ListDl.Navigate(New Uri(UrlListe))
+                    If ListDl.Url = New Uri(UrlListe) Then
                         ListDl.Refresh()
                     End If
                 Catch ex As Exception
