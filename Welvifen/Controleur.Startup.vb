@@ -336,10 +336,13 @@ Partial Public Class Controleur
     ''' </summary>
     Function LoadMe()
         If System.IO.File.Exists(Application.StartupPath & "\Confs\" & OldStateR("FORMS", "Identifiant", "String", Application.StartupPath & "\oldstate.my") & ".in4") Then
+            ' Choosing the identifier writes the .in4's default site and stabu: the saved ones come first.
+            Dim SAVEDSITE As Integer = OldStateR("FORMS", "Site", "Integer", Application.StartupPath & "\oldstate.my")
+            Dim SAVEDSTABU As Integer = OldStateR("FORMS", "Stabu", "Integer", Application.StartupPath & "\oldstate.my")
             Identifiant_Combo.SelectedItem = OldStateR("FORMS", "Identifiant", "String", Application.StartupPath & "\oldstate.my")
             removehireslores()
-            Site_Combo.SelectedIndex = OldStateR("FORMS", "Site", "Integer", Application.StartupPath & "\oldstate.my")
-            Stabu_Combo.SelectedIndex = OldStateR("FORMS", "Stabu", "Integer", Application.StartupPath & "\oldstate.my")
+            Site_Combo.SelectedIndex = SAVEDSITE
+            Stabu_Combo.SelectedIndex = SAVEDSTABU
             ' The section name is built from the one-based positions. Site index 0 and Stabu index
             ' 2 give "SITE1-STABU3". DISTANT changes only for exactly "Distant" or "Local". Any
             ' other value keeps the earlier state, set by the virtualized marker or left False.

@@ -20,7 +20,15 @@ Public Class StartAndConnectTests
     <Fact>
     Public Sub W1_RestartRestoresIdentifierSiteAndStabu()
         Identifier()
-        Start()
+        ' Two sites, the second the default: the chosen site 1 and stabu 2 are not the defaults.
+        Dim demo = File.ReadAllText(Conf)
+        Dim stabu = demo.Substring(demo.IndexOf("[SITE1-STABU1]"), demo.IndexOf("[OPTIONS]") - demo.IndexOf("[SITE1-STABU1]"))
+        File.WriteAllText(Conf, demo.Replace("SitesActifs=1", "SitesActifs=2").Replace("StabusActives=1", "StabusActives=2").Replace("BoxDefaultSite=1", "BoxDefaultSite=2") &
+                          stabu.Replace("STABU1", "STABU2").Replace("Portail", "Garage") & "[SITE2]" & vbLf & "NomSite=Bureau" & vbLf & "StabusActives=1" & vbLf &
+                          stabu.Replace("SITE1", "SITE2").Replace("Portail", "Accueil"))
+        Dim first = Start()
+        first.Site_Combo.SelectedIndex = 0
+        first.Stabu_Combo.SelectedIndex = 1
         Dispose()
         Assert.Contains("Identifiant=demo", File.ReadAllText(Path.Combine(Here, "oldstate.my")))
         Dim asked As Boolean
@@ -28,7 +36,7 @@ Public Class StartAndConnectTests
         Assert.False(asked)
         Assert.Equal("demo", c.Identifiant_Combo.Text)
         Assert.Equal("Maison", c.Site_Combo.Text)
-        Assert.Equal("Portail", c.Stabu_Combo.Text)
+        Assert.Equal("Garage", c.Stabu_Combo.Text)
     End Sub
 
     <Fact>
